@@ -1,0 +1,274 @@
+Option Compare Text
+#Region " Imports "
+
+Imports System
+Imports axshockwaveflashobjects
+Imports System.IO
+Imports System.Net
+Imports System.Timers
+Imports System.Environment
+Imports System.Media.SoundPlayer
+Imports System.Drawing.Drawing2D
+Imports Microsoft.StdFormat
+Imports System.Drawing.Imaging
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports System.Threading
+#End Region
+
+Partial Friend Class Form1
+    Inherits Form
+    Public tits As String
+    Friend WithEvents teststr As System.Windows.Forms.TextBox
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents fecal As System.Windows.Forms.TextBox
+    Public WithEvents c1 As System.Windows.Forms.Label
+    Public WithEvents c2 As System.Windows.Forms.Label
+    Friend WithEvents ofa As System.Timers.Timer
+    Friend WithEvents Redraw As System.Timers.Timer
+
+    ''' <summary>
+    ''' Loads the page into the browser, saves its source to a temp file, lists every line in
+    ''' ListBox1 and collects the linked .swf addresses in ListBox2.
+    ''' </summary>
+    Private Sub GoButt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButt.Click
+
+        Dim webClient As New System.Net.WebClient
+        Dim Ov, Cn, SC, lb As Object
+        Cn = 0
+        Dim Inn As String = ""
+        lb = Inn
+        Cursor.Current = Cursors.WaitCursor
+        ' Any failing statement from here on is skipped, so a failed navigation or download does
+        ' not stop the handler.
+        On Error Resume Next
+        If tits <> "" Then
+            AxWebBrowser1.Navigate(tits)
+
+        Else
+            AxWebBrowser1.Navigate(locationa.Text)
+
+        End If
+        Cursor.Current = Cursors.Default
+
+        ' With an empty base address, DownloadFile uses the address exactly as given.
+        webClient.BaseAddress = ""
+
+        If tits <> "" Then
+            If Strings.Left(locationa.Text, 3) <> "htt" Then
+                locationa.Text = "http://" & (locationa.Text)
+            End If
+            webClient.DownloadFile(tits, "c:\afpdl.tmp")
+
+        End If
+        If tits = "" Then
+            If Strings.Left(locationa.Text, 3) <> "htt" Then
+                locationa.Text = "http://" & (locationa.Text)
+            End If
+            webClient.DownloadFile(locationa.Text, "c:\afpdl.tmp")
+        End If
+
+        ' Every call overwrites this same file, so the reader must be closed before the next load.
+        Dim tex As New StreamReader("c:\afpdl.tmp")
+
+        ListBox1.Items.Clear()
+        ListBox2.Items.Clear()
+
+        Do
+            Ov = tex.ReadLine
+            If Ov <> Nothing Then ListBox1.Items.Add(Ov)
+
+            SC = HTMLsearch(Ov)
+
+            If Strings.Left(SC, 1) = "/" And (Strings.Right(locationa.Text, 1) = "/") Then
+                SC = Strings.Left(locationa.Text, Len(locationa.Text) - 1) + SC
+            End If
+            If Strings.Left(SC, 1) = "/" And (Strings.Right(locationa.Text, 1) <> "/") Then
+                SC = locationa.Text + SC
+            End If
+
+            ' fecal.Text holds the last absolute link that was added, so a repeat of it is
+            ' ignored.
+            If SC <> fecal.Text Then
+                If (SC <> Nothing And Strings.Left(SC, 4) <> "http") = True Then
+                    lb = locationa.Text
+                    If (Strings.Right(lb, 1) <> "/") Then
+                        Do
+                            lb = Strings.Left(lb, Len(lb) - 1)
+                        Loop While (Strings.Right(lb, 1) <> "/")
+                    End If
+                    If (lb <> "http://") Then
+                        ' Only the last entry is compared, so only back-to-back duplicates are
+                        ' dropped.
+                        If (ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (lb + SC)) And ((Strings.Right((lb + SC), 4) = ".swf")) = True Then
+                            ListBox2.Items.Add(lb + SC)
+                        End If
+                    End If
+                    If (lb = "http://") Then
+                        If (ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (locationa.Text + "/" + SC)) And ((Strings.Right((locationa.Text + "/" + SC), 4) = ".swf")) = True Then
+                            ListBox2.Items.Add(locationa.Text + "/" + SC)
+                        End If
+                    End If
+
+
+                End If
+                If (SC <> Nothing And Strings.Left(SC, 4) = "http" And ListBox2.Items.Item(ListBox2.Items.Count - 1) <> SC And Strings.Right(SC, 4) = ".swf") = True Then
+                    ListBox2.Items.Add(SC)
+                    fecal.Text = SC
+                End If
+            End If
+
+        Loop Until Ov Is Nothing
+        tex.Close()
+
+    End Sub
+
+    Private Sub locationa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles locationa.KeyPress
+        ' Chr(13) is Enter.
+        If e.KeyChar = Chr(13) Then
+            GoButt_Click(Nothing, Nothing)
+            tits = locationa.Text
+            Me.AxWebBrowser1.Navigate(tits)
+        End If
+    End Sub
+
+    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
+
+        ' When stepping is on, this resumes normal play. Otherwise it stops the movie and lets the
+        ' timer advance one frame per tick.
+        If stepper.Enabled = True Then
+            stepper.Enabled = False
+            swf.Play()
+        ElseIf stepper.Enabled = False Then
+            stepper.Enabled = True
+            swf.Stop()
+        End If
+    End Sub
+
+    Private Sub stepper_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stepper.Tick
+        ' Stopping first keeps the movie from running on between ticks.
+        swf.Stop()
+        swf.Forward()
+    End Sub
+
+    Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
+        ' Stepping is switched off first so the timer cannot move the frame after a manual action.
+        stepper.Enabled = False
+        swf.Stop()
+    End Sub
+
+    Private Sub Label8_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label8.Click
+        stepper.Enabled = False
+        swf.Stop()
+        swf.Back()
+    End Sub
+
+    Private Sub Label10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label10.Click
+        stepper.Enabled = False
+        swf.Stop()
+        swf.Forward()
+    End Sub
+
+    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label9.Click
+        Label24_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub ofa_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles ofa.Elapsed
+        Label11.Visible = False
+        ofa.Stop()
+    End Sub
+
+    Private Sub Label12_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label12.Click
+        Me.AxWebBrowser1.GoBack()
+    End Sub
+
+    Private Sub Label14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label14.Click
+        Me.AxWebBrowser1.GoForward()
+    End Sub
+
+    Private Sub Label30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label30.Click
+        Me.AxWebBrowser1.Navigate("www.google.com")
+    End Sub
+
+    Private Sub Label31_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label31.Click
+        Me.AxWebBrowser1.Refresh()
+    End Sub
+
+    Private Sub Label32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label32.Click
+        Me.AxWebBrowser1.Stop()
+    End Sub
+
+    Private Sub Label33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label33.Click
+        Label21_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub c2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles c2.MouseEnter
+        c2.BackColor() = Color.WhiteSmoke
+    End Sub
+    Private Sub c2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c2.MouseLeave
+        c2.BackColor() = Color.LightGray
+    End Sub
+    Private Sub c1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1.MouseEnter
+        c1.BackColor() = Color.WhiteSmoke
+    End Sub
+    Private Sub c1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1.MouseLeave
+        c1.BackColor() = Color.LightGray
+    End Sub
+
+    Private Sub Openopt_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Openopt.MouseEnter
+        ' Hovering over the panel or Command8 stops the timer, so the panel stays open.
+        conclave.Stop()
+    End Sub
+
+    Private Sub conclave_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles conclave.Elapsed
+        Openopt.Visible = False
+    End Sub
+
+    Private Sub Command8_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Command8.MouseMove
+        conclave.Stop()
+    End Sub
+
+    Private Sub Redraw_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles Redraw.Elapsed
+        ' One-shot timer. Shrinking and restoring the width by one pixel forces a relayout and
+        ' leaves the size unchanged.
+        Redraw.Stop()
+        Me.Width = Me.Width - 1
+        Me.Width = Me.Width + 1
+    End Sub
+
+    Private Sub slider_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles slider.Scroll
+        ' Jumps to the slider frame and keeps the play state it had before the jump.
+        If swf.IsPlaying = True Then
+            swf.GotoFrame(slider.Value)
+            swf.Play()
+        Else
+            swf.GotoFrame(slider.Value)
+            swf.StopPlay()
+        End If
+    End Sub
+
+    Private Sub AxWebBrowser1_NavigateComplete2(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_NavigateComplete2Event) Handles AxWebBrowser1.NavigateComplete2
+        On Error Resume Next
+        locationa.Text = AxWebBrowser1.LocationURL
+    End Sub
+
+    Private Sub AxWebBrowser1_TitleChange1(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_TitleChangeEvent) Handles AxWebBrowser1.TitleChange
+        ' teststr holds the last address that was processed, so a title change on the same page
+        ' does not reload the lists.
+        If teststr.Text <> AxWebBrowser1.LocationURL Then
+            locationa.Text = AxWebBrowser1.LocationURL
+            ' tits keeps the full address to download, and the text box is trimmed to its
+            ' directory so relative links resolve against it.
+            tits = locationa.Text
+            If (Strings.Right(locationa.Text, 1) <> "/") Then
+                Do
+                    locationa.Text = Strings.Left(locationa.Text, Len(locationa.Text) - 1)
+                Loop While (Strings.Right(locationa.Text, 1) <> "/") And Len(locationa.Text) > 0
+            End If
+            GoButt_Click(Nothing, Nothing)
+            ' The address is marked as processed only after the load.
+            teststr.Text = AxWebBrowser1.LocationURL
+        End If
+    End Sub
+
+End Class
