@@ -123,6 +123,15 @@ Partial Friend Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Returns the first address in the line that ends in .swf, as in src="...", value="..." or
+    ''' data="...", quoted or not, and "" where there is none or the line is Nothing.
+    ''' </summary>
+    Private Function HTMLsearch(ByVal line As String) As String
+        If line Is Nothing Then Return ""
+        Return System.Text.RegularExpressions.Regex.Match(line, "(?:src|value|data)\s*=\s*[""']?([^""'\s>]+\.swf)(?=[""'\s>]|$)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value
+    End Function
+
     Private Sub locationa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles locationa.KeyPress
         ' Chr(13) is Enter.
         If e.KeyChar = Chr(13) Then

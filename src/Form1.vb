@@ -335,6 +335,25 @@ L0:
         If MenuItem40.Checked = False Then MenuItem40.Checked = True Else
     End Sub
 
+    ''' <summary>
+    ''' Core, the start-up form, stays hidden, so closing the main window ends the program.
+    ''' </summary>
+    Private Sub Form1_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        Application.Exit()
+    End Sub
+
+    Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
+        On Error Resume Next
+        Dim a As New about
+        a.Visible = True
+    End Sub
+
+    Private Sub MenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
+        On Error Resume Next
+        Dim c As New config
+        c.Visible = True
+    End Sub
+
     Private Sub MenuItem46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem46.Click
         On Error Resume Next
         Dim c As New Confirm
@@ -394,6 +413,33 @@ L0:
         On Error Resume Next
         If MenuItem34.Checked = True Then FATFF.Interval = 10 : FATFF.Enabled = True
         If MenuItem35.Checked = True Then TenFF.Interval = 10 : TenFF.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Letting go of Label36 ends fast forward in either mode.
+    ''' </summary>
+    Private Sub Label36_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label36.MouseUp
+        On Error Resume Next
+        FATFF.Enabled = False
+        TenFF.Enabled = False
+    End Sub
+
+    Private Sub FATFF_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FATFF.Tick
+        On Error Resume Next
+        swf.Forward()
+    End Sub
+
+    ''' <summary>
+    ''' Rewinds 10 frames a tick while Label37 is held, as Label36 fast forwards.
+    ''' </summary>
+    Private Sub Label37_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label37.MouseDown
+        On Error Resume Next
+        TenREW.Interval = 10 : TenREW.Enabled = True
+    End Sub
+
+    Private Sub Label37_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label37.MouseUp
+        On Error Resume Next
+        TenREW.Enabled = False
     End Sub
 
     Private Sub command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles command1.Click

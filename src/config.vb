@@ -18,6 +18,7 @@ Public Class config
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        frmStyle.cfg = Me
         frmStyle.get_style()
 
     End Sub
@@ -294,7 +295,7 @@ Public Class config
         '
         'Picture1
         '
-        Me.Picture1.Image = New System.Drawing.Bitmap("Q:\Windows-Desktop\Backup\Drametia App Maker\images\config.BMP")
+        Me.Picture1.Image = New System.Drawing.Bitmap(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "config.bmp"))
         Me.Picture1.Location = New System.Drawing.Point(32, 496)
         Me.Picture1.Name = "Picture1"
         Me.Picture1.Size = New System.Drawing.Size(435, 40)
@@ -414,4 +415,28 @@ Public Class config
 
 #End Region
 
+    ''' <summary>
+    ''' Saves what frmStyle.get_style fills, so the dialog shows it the next time.
+    ''' </summary>
+    Private Sub get_cfg3()
+        On Error Resume Next
+        Dim i As Integer
+        For i = 1 To 5
+            SaveSetting("Advanced Flash Player", "Settings", "Check" & i, CType(Controls("Check" & i), CheckBox).Checked)
+            SaveSetting("Advanced Flash Player", "Settings", "Text" & (i + 6), Controls("Text" & (i + 6)).Text)
+        Next
+    End Sub
+
+    Private Sub Command7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command7.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Command(N+7) fills Text(N+6), so Command8 fills Text7 and Command11 fills Text10.
+    ''' </summary>
+    Private Sub Command8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command8.Click, Command11.Click
+        On Error Resume Next
+        Dim d As New OpenFileDialog
+        If d.ShowDialog() = DialogResult.OK Then Controls("Text" & (Mid(sender.Name, 8) - 1)).Text = d.FileName
+    End Sub
 End Class

@@ -141,6 +141,8 @@ Private Sub Timer2_Elapsed(ByVal sender As System.Object, ByVal e As System.Time
 
     Private Sub ListBox2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox2.DoubleClick
         SaveSetting("AFP", "AFP", "AFP", ListBox2.SelectedItem)
+        ' Asks the main window's MainTimer to bring the player forward.
+        SaveSetting("Advanced Flash Player", "Settings", "Focusback", "YES")
     End Sub
 
 Private Sub Timer3_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles Timer3.Elapsed

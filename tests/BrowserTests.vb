@@ -1,0 +1,40 @@
+Imports System.Text
+
+Public Class BrowserTests
+    Implements IDisposable
+
+    Private ReadOnly f As AFPdotNET.Form1 = Player()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub APageListsItsLinesAndBothSwfLinksAbsoluteAndOnePlays()
+        Dim pages As New Dictionary(Of String, Byte())
+        Dim root = Serve(pages)
+        pages("/dir/page.html") = Encoding.ASCII.GetBytes(
+            "<html><body>" & vbLf &
+            "<embed src=""movies/one.swf"" width=100>" & vbLf &
+            "<p>no movie here</p>" & vbLf &
+            "<object data=" & root & "other/two.swf></object>" & vbLf &
+            "<param name=movie value='movies/one.swf'>" & vbLf &
+            "</body></html>")
+        pages("/dir/movies/one.swf") = SwfBytes(30, 10)
+        Raise(f.Label9, "OnClick")
+        Assert.True(f.browse.Visible)
+        f.locationa.Text = root & "dir/page.html"
+        Raise(f.locationa, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+        Assert.Equal(6, f.ListBox1.Items.Count)
+        Assert.Equal("<p>no movie here</p>", f.ListBox1.Items(2))
+        Assert.Equal({root & "dir/movies/one.swf", root & "other/two.swf", root & "dir/movies/one.swf"}, f.ListBox2.Items.Cast(Of String)())
+        Wait(300)
+        Assert.Equal(3, f.ListBox2.Items.Count)
+
+        f.ListBox2.SelectedIndex = 0
+        Raise(f.ListBox2, "OnDoubleClick")
+        Assert.False(f.browse.Visible)
+        Assert.True(Pump(Function() f.swf.TotalFrames = 30))
+        Assert.Equal(root & "dir/movies/one.swf", f.swf.Movie)
+    End Sub
+End Class
