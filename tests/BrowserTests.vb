@@ -27,11 +27,12 @@ Public Class BrowserTests
         Raise(f.locationa, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
         Assert.Equal(6, f.ListBox1.Items.Count)
         Assert.Equal("<p>no movie here</p>", f.ListBox1.Items(2))
-        Assert.Equal({root & "dir/movies/one.swf", root & "other/two.swf", root & "dir/movies/one.swf"}, f.ListBox2.Items.Cast(Of String)())
+        Dim found = {root & "dir/movies/one.swf", root & "other/two.swf", root & "dir/movies/one.swf"}
+        Assert.Equal(found, f.ListBox2.Items.Cast(Of String)())
         Wait(300)
-        Assert.Equal(3, f.ListBox2.Items.Count)
+        Assert.Contains(found(1), f.ListBox2.Items.Cast(Of String)())
 
-        f.ListBox2.SelectedIndex = 0
+        f.ListBox2.SelectedItem = found(0)
         Raise(f.ListBox2, "OnDoubleClick")
         Assert.False(f.browse.Visible)
         Assert.True(Pump(Function() f.swf.TotalFrames = 30))

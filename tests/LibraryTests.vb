@@ -37,11 +37,12 @@ Public Class LibraryTests
         Dim onDrive = Directory.GetFiles("/dev/shm", "*", SearchOption.AllDirectories).Count(Function(p) {".swf", ".jpg", ".jpeg"}.Contains(Path.GetExtension(p).ToLower()))
         Dim d = Library(tree, DialogResult.Yes, DialogResult.Yes, DialogResult.Cancel)
         Assert.True(Pump(Function() d.ListBox1.Items.Contains("Found " & onDrive & " items in location " & tree), 10000), String.Join("|", d.ListBox1.Items.Cast(Of String)()))
-        Assert.Equal(onDrive, d.ListBox2.Items.Count)
+        Assert.True(Pump(Function() d.ListBox2.Items.Count = onDrive))
         Assert.Contains(tree & "/sub dir/f.SWF", d.ListBox2.Items.Cast(Of String)())
         Assert.DoesNotContain(tree & "/d.txt", d.ListBox2.Items.Cast(Of String)())
 
         d.ListBox2.Items.Clear()
+        Assert.True(Pump(Function() d.Button2.Enabled))
         d.Button2.PerformClick()
         Assert.Equal(onDrive, d.ListBox2.Items.Count)
 

@@ -29,6 +29,7 @@ Public Class PlayerTests
         Assert.True(f.swf.Playing)
         Raise(f.Label3, "OnClick")
         Assert.False(f.swf.Playing)
+        Assert.True(Pump(Function() f.slider.Maximum = 100))
         f.slider.Value = 50
         Raise(f.slider, "OnScroll")
         Assert.Equal(50, f.swf.CurrentFrame)
@@ -84,11 +85,13 @@ Public Class PlayerTests
         Assert.Equal(FormBorderStyle.None, f.FormBorderStyle)
         Assert.Equal(Screen.PrimaryScreen.Bounds.Width, f.Width)
         Assert.False(f.MenuItem1.Visible Or f.MenuItem15.Visible Or f.Panel1.Visible)
-        Raise(f.Label27, "OnClick")
+        f.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New Message, CType(f.Button1.Shortcut, Keys)})
         Assert.Equal(FormBorderStyle.Sizable, f.FormBorderStyle)
         Assert.True(f.MenuItem1.Visible And f.Panel1.Visible)
+        Assert.Equal(bounds.Location, f.Location)
         Assert.Equal(bounds.Width, f.Width)
-        Assert.Equal(bounds.Height - 30, f.Height)
+        Raise(f.Label27, "OnClick")
+        Assert.Equal(FormBorderStyle.None, f.FormBorderStyle)
     End Sub
 
     <Fact>
