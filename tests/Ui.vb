@@ -92,7 +92,7 @@ Module Ui
     End Function
 
     Public Function SwfFile(ByVal frames As Integer, ByVal rate As Integer) As String
-        Dim p = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".swf")
+        Dim p = Path.Combine(Path.GetTempPath(), "afp-" & frames & "-" & rate & ".swf")
         File.WriteAllBytes(p, SwfBytes(frames, rate))
         Return p
     End Function

@@ -55,10 +55,6 @@ Namespace AxSHDocVw
             If _index < _history.Count - 1 Then _index += 1 : Arrived()
         End Sub
 
-        Public Overrides Sub Refresh()
-            MyBase.Refresh()
-        End Sub
-
         Public Sub [Stop]()
         End Sub
 
