@@ -1,13 +1,7 @@
 Imports System.Text
 
 Public Class BrowserTests
-    Implements IDisposable
-
-    Private ReadOnly f As AFPdotNET.Form1 = Player()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits WithPlayer
 
     <Fact>
     Public Sub APageListsItsLinesAndBothSwfLinksAbsoluteAndOnePlays()

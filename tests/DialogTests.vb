@@ -1,11 +1,5 @@
 Public Class DialogTests
-    Implements IDisposable
-
-    Private ReadOnly f As AFPdotNET.Form1 = Player()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits WithPlayer
 
     <Fact>
     Public Sub ExitAsksAndNoStays()
@@ -34,6 +28,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub SettingsAreAsLeftWhenOpenedAgain()
+        Dim was = {GetSetting("Advanced Flash Player", "Settings", "Check1"), GetSetting("Advanced Flash Player", "Settings", "Text7")}
         f.MenuItem13.PerformClick()
         Dim c = Open(Of AFPdotNET.config)()
         Dim ticked = Not c.Check1.Checked
@@ -47,5 +42,8 @@ Public Class DialogTests
         Assert.Equal(ticked, c.Check1.Checked)
         Assert.Equal(path, c.Text7.Text)
         Assert.NotNull(c.Picture1.Image)
+        c.Check1.Checked = was(0) = "True"
+        c.Text7.Text = was(1)
+        c.Command7.PerformClick()
     End Sub
 End Class

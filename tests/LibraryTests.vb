@@ -1,9 +1,7 @@
 Imports System.IO
 
 Public Class LibraryTests
-    Implements IDisposable
-
-    Private ReadOnly f As AFPdotNET.Form1 = Player()
+    Inherits WithPlayer
     Private ReadOnly tree As String = "/dev/shm/" & Guid.NewGuid().ToString("N")
 
     Public Sub New()
@@ -11,8 +9,8 @@ Public Class LibraryTests
         Kill("c:\go.bat")
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
         If Directory.Exists(tree) Then Directory.Delete(tree, True)
     End Sub
 

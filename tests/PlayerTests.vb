@@ -2,13 +2,7 @@ Imports System.IO
 Imports System.Text
 
 Public Class PlayerTests
-    Implements IDisposable
-
-    Private ReadOnly f As AFPdotNET.Form1 = Player()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits WithPlayer
 
     <Fact>
     Public Sub AnOpenedMovieSetsTheSliderAndTheLabelsCountFromItsRate()

@@ -5,6 +5,17 @@ Imports System.Reflection
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
+''' <summary>A test that starts the program to its main window, f, and ends it afterwards.</summary>
+Public MustInherit Class WithPlayer
+    Implements IDisposable
+
+    Friend ReadOnly f As AFPdotNET.Form1 = Player()
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+End Class
+
 ''' <summary>
 ''' Drives the program's forms as a user would: the message loop, events on controls, answers to
 ''' modal dialogs, a .swf file and a page server on this machine.
