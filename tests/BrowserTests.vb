@@ -32,4 +32,24 @@ Public Class BrowserTests
         Assert.True(Pump(Function() f.swf.TotalFrames = 30))
         Assert.Equal(root & "dir/movies/one.swf", f.swf.Movie)
     End Sub
+
+    <Fact>
+    Public Sub BackAndForwardTakeOneClickEach()
+        Dim pages As New Dictionary(Of String, Byte())
+        Dim root = Serve(pages)
+        pages("/a.html") = Encoding.ASCII.GetBytes("<embed src=""a.swf"">")
+        pages("/b.html") = Encoding.ASCII.GetBytes("<embed src=""b.swf"">")
+        Raise(f.Label9, "OnClick")
+        For Each page In {"a", "b"}
+            f.locationa.Text = root & page & ".html"
+            Raise(f.locationa, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+            Assert.True(Pump(Function() f.teststr.Text = root & page & ".html"))
+        Next
+        Raise(f.Label12, "OnClick")
+        Assert.True(Pump(Function() f.locationa.Text = root & "a.html"))
+        Assert.Equal({root & "a.swf"}, f.ListBox2.Items.Cast(Of String)())
+        Raise(f.Label14, "OnClick")
+        Assert.True(Pump(Function() f.locationa.Text = root & "b.html"))
+        Assert.Equal({root & "b.swf"}, f.ListBox2.Items.Cast(Of String)())
+    End Sub
 End Class

@@ -15,6 +15,17 @@ Public Class PlayerTests
     End Sub
 
     <Fact>
+    Public Sub FileOpenFilePlaysTheChosenMovie()
+        Dim movie = SwfFile(600, 12)
+        f.cdi.FileName = movie
+        Answer(DialogResult.OK)
+        f.MenuItem50.PerformClick()
+        Assert.Equal(movie, f.swf.Movie)
+        Assert.True(Pump(Function() f.Label28.Text = "12", 8000), "frames per second: " & f.Label28.Text)
+        Assert.Equal("50 seconds", f.estella.Text)
+    End Sub
+
+    <Fact>
     Public Sub PlayPauseStopStepAndSeek()
         Load(f, SwfFile(100, 12))
         Raise(f.command1, "OnClick")

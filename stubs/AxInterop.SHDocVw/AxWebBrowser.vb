@@ -40,6 +40,8 @@ Namespace AxSHDocVw
 
         Public Sub Navigate(ByVal url As String)
             If url.IndexOf("://") < 0 Then url = "http://" & url
+            ' The address already shown is loaded again in its place, keeping the history.
+            If url = LocationURL Then Arrived() : Return
             ' A new address drops the forward part of the history.
             _history.RemoveRange(_index + 1, _history.Count - _index - 1)
             _history.Add(url)
