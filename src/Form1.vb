@@ -168,13 +168,13 @@ Partial Class Form1
         blog = CStr(swf.CurrentFrame)
         ' Total length is total frames divided by that rate, e.g. 600 frames at 12 gives 50. With
         ' a rate of 0 the division fails and the error is skipped.
-        estella.Text = CStr(Int(swf.TotalFrames / CDbl(Label28.Text)))
+        estella.Text = CStr(Int(swf.TotalFrames \ CDbl(Label28.Text)))
         ' Values of 1 or less show as 0.
         If estella.Text <= 1 Then estella.Text = "0"
         If estella.Text = "" Then estella.Text = "0"
         estella.Text = estella.Text & " seconds"
         ' Time left counts only the remaining frames, e.g. frame 240 of 600 at 12 gives 30.
-        rennies.Text = CStr(Int((swf.TotalFrames - swf.CurrentFrame) / CDbl(Label28.Text)))
+        rennies.Text = CStr(Int((swf.TotalFrames - swf.CurrentFrame) \ CDbl(Label28.Text)))
         If rennies.Text <= 1 Then rennies.Text = "0"
         If rennies.Text = "" Then rennies.Text = "0"
         rennies.Text = rennies.Text & " seconds"

@@ -12,6 +12,10 @@ Public Class PlayerTests
         Assert.True(Pump(Function() Val(f.Label28.Text) >= 10, 3000), "frames per second: " & f.Label28.Text)
         Assert.Equal(Int(100 / CDbl(f.Label28.Text)) & " seconds", f.estella.Text)
         Assert.EndsWith(" seconds", f.rennies.Text)
+        Raise(f.Label3, "OnClick")
+        Assert.True(Pump(Function() f.Label28.Text = "0"))
+        Assert.Equal("0 seconds", f.estella.Text)
+        Assert.Equal("0 seconds", f.rennies.Text)
     End Sub
 
     <Fact>
