@@ -53,6 +53,8 @@ Partial Friend Class Form1
 
         ' With an empty base address, DownloadFile uses the address exactly as given.
         webClient.BaseAddress = ""
+        ' The last page's copy goes first, so a failed download lists nothing rather than that page.
+        Kill("c:\afpdl.tmp")
 
         If tits <> "" Then
             If Strings.Left(locationa.Text, 3) <> "htt" Then
@@ -73,6 +75,7 @@ Partial Friend Class Form1
 
         ListBox1.Items.Clear()
         ListBox2.Items.Clear()
+        fecal.Text = ""
 
         Do
             Ov = tex.ReadLine
@@ -80,11 +83,12 @@ Partial Friend Class Form1
 
             SC = HTMLsearch(Ov)
 
+            ' A link that starts with / is joined to the site's root.
             If Strings.Left(SC, 1) = "/" And (Strings.Right(locationa.Text, 1) = "/") Then
-                SC = Strings.Left(locationa.Text, Len(locationa.Text) - 1) + SC
+                SC = New Uri(New Uri(locationa.Text), CStr(SC)).AbsoluteUri
             End If
             If Strings.Left(SC, 1) = "/" And (Strings.Right(locationa.Text, 1) <> "/") Then
-                SC = locationa.Text + SC
+                SC = New Uri(New Uri(locationa.Text), CStr(SC)).AbsoluteUri
             End If
 
             ' fecal.Text holds the last absolute link that was added, so a repeat of it is
@@ -100,19 +104,19 @@ Partial Friend Class Form1
                     If (lb <> "http://") Then
                         ' Only the last entry is compared, so only back-to-back duplicates are
                         ' dropped.
-                        If (ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (lb + SC)) And ((Strings.Right((lb + SC), 4) = ".swf")) = True Then
+                        If (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (lb + SC)) And ((Strings.Right((lb + SC), 4) = ".swf")) = True Then
                             ListBox2.Items.Add(lb + SC)
                         End If
                     End If
                     If (lb = "http://") Then
-                        If (ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (locationa.Text + "/" + SC)) And ((Strings.Right((locationa.Text + "/" + SC), 4) = ".swf")) = True Then
+                        If (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (locationa.Text + "/" + SC)) And ((Strings.Right((locationa.Text + "/" + SC), 4) = ".swf")) = True Then
                             ListBox2.Items.Add(locationa.Text + "/" + SC)
                         End If
                     End If
 
 
                 End If
-                If (SC <> Nothing And Strings.Left(SC, 4) = "http" And ListBox2.Items.Item(ListBox2.Items.Count - 1) <> SC And Strings.Right(SC, 4) = ".swf") = True Then
+                If (SC <> Nothing And Strings.Left(SC, 4) = "http" And (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> SC) And Strings.Right(SC, 4) = ".swf") = True Then
                     ListBox2.Items.Add(SC)
                     fecal.Text = SC
                 End If
@@ -135,6 +139,8 @@ Partial Friend Class Form1
     Private Sub locationa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles locationa.KeyPress
         ' Chr(13) is Enter.
         If e.KeyChar = Chr(13) Then
+            ' Cleared so the load takes the typed address, not the last page's.
+            tits = ""
             GoButt_Click(Nothing, Nothing)
             tits = locationa.Text
             Me.AxWebBrowser1.Navigate(tits)

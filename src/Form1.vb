@@ -91,8 +91,7 @@ Partial Class Form1
             If SBco = "YES" Then Panel1.Visible = True
             If SBco = "NO" Then Panel1.Visible = False
             Me.Width = CInt(w)
-            ' The restored height is 30 less than the saved one, e.g. a saved 500 gives 470.
-            Me.Height = h - 30
+            Me.Height = CInt(h)
             Me.Top = CInt(t)
             Me.Left = CInt(l)
             Me.FormBorderStyle = FormBorderStyle.Sizable
@@ -101,7 +100,7 @@ Partial Class Form1
             
             ' Cursor.Show and Cursor.Hide are counted by Windows, so unmatched calls pile up. veta
             ' records the current state so the menu handlers only call the one that changes it.
-            Cursor.Show()
+            If veta = "Hide" Then Cursor.Show()
             veta = "Show"
         ElseIf Me.FormBorderStyle <> FormBorderStyle.None Then
             ' Set to Normal before the bounds are read, so the saved values are those of the
@@ -459,7 +458,8 @@ L0:
         With cdi
             .Title = version & " -- Open a file"
             .Filter = "All Compatible Files (*.swf, *.jpg, *.jpeg)|*.jpg;*.swf;*.exe;*.jpeg|Macromedia swf (*.swf)|*.swf|JPEG Files (*.jpg, *.jpeg)|*.jpg;*.jpeg|All Files (*.*)|*.*"
-            .ShowDialog()
+            ' A cancelled dialog keeps the last file name, so only OK goes on.
+            If .ShowDialog() <> DialogResult.OK Then Exit Sub
             If Len(.FileName) = 0 Then Exit Sub
             a = .FileName
             If a = swf.Movie Then Exit Sub

@@ -28,7 +28,7 @@ Public Class dropper
     ListBox1.Items.Add("Media Library")
     ListBox1.Items.Add("")
 
-    fb.ShowDialog()
+    If fb.ShowDialog() <> DialogResult.OK Then fb.SelectedPath = ""
 
     Button1.Enabled = False
     Button2.Enabled = False
@@ -42,6 +42,8 @@ Public Class dropper
         ListBox1.Items.Add("Device not ready.")
         ListBox1.Items.Add("Advice: Remount network drives, Clean media, Check USB/Firewire connections and try again")
         Button1.Enabled = True
+        Button2.Enabled = True
+        Button3.Enabled = True
         Exit Sub
     Else
         ListBox1.Items.Add("")

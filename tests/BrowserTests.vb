@@ -13,18 +13,19 @@ Public Class BrowserTests
             "<p>no movie here</p>" & vbLf &
             "<object data=" & root & "other/two.swf></object>" & vbLf &
             "<param name=movie value='movies/one.swf'>" & vbLf &
+            "<embed src=""/top.swf"">" & vbLf &
             "</body></html>")
         pages("/dir/movies/one.swf") = SwfBytes(30, 10)
         Raise(f.Label9, "OnClick")
         Assert.True(f.browse.Visible)
         f.locationa.Text = root & "dir/page.html"
         Raise(f.locationa, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
-        Assert.Equal(6, f.ListBox1.Items.Count)
+        Assert.Equal(7, f.ListBox1.Items.Count)
         Assert.Equal("<p>no movie here</p>", f.ListBox1.Items(2))
-        Dim found = {root & "dir/movies/one.swf", root & "other/two.swf", root & "dir/movies/one.swf"}
+        Dim found = {root & "dir/movies/one.swf", root & "other/two.swf", root & "dir/movies/one.swf", root & "top.swf"}
         Assert.Equal(found, f.ListBox2.Items.Cast(Of String)())
-        Wait(300)
-        Assert.Contains(found(1), f.ListBox2.Items.Cast(Of String)())
+        Assert.True(Pump(Function() f.teststr.Text = root & "dir/page.html"))
+        Assert.Equal(found, f.ListBox2.Items.Cast(Of String)())
 
         f.ListBox2.SelectedItem = found(0)
         Raise(f.ListBox2, "OnDoubleClick")
@@ -38,7 +39,7 @@ Public Class BrowserTests
         Dim pages As New Dictionary(Of String, Byte())
         Dim root = Serve(pages)
         pages("/a.html") = Encoding.ASCII.GetBytes("<embed src=""a.swf"">")
-        pages("/b.html") = Encoding.ASCII.GetBytes("<embed src=""b.swf"">")
+        pages("/b.html") = Encoding.ASCII.GetBytes("<embed src=""" & root & "b.swf"">")
         Raise(f.Label9, "OnClick")
         For Each page In {"a", "b"}
             f.locationa.Text = root & page & ".html"

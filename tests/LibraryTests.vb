@@ -33,7 +33,7 @@ Public Class LibraryTests
             File.WriteAllBytes(Path.Combine(tree, name), SwfBytes(40, 8))
         Next
         Dim onDrive = Directory.GetFiles("/dev/shm", "*", SearchOption.AllDirectories).Count(Function(p) {".swf", ".jpg", ".jpeg"}.Contains(Path.GetExtension(p).ToLower()))
-        Dim d = Library(tree, DialogResult.Yes, DialogResult.Yes, DialogResult.Cancel)
+        Dim d = Library(tree, DialogResult.Yes, DialogResult.Yes, DialogResult.OK)
         Assert.True(Pump(Function() d.ListBox1.Items.Contains("Found " & onDrive & " items in location " & tree), 10000), String.Join("|", d.ListBox1.Items.Cast(Of String)()))
         Assert.True(Pump(Function() d.ListBox2.Items.Count = onDrive))
         Assert.Contains(tree & "/sub dir/f.SWF", d.ListBox2.Items.Cast(Of String)())
@@ -55,8 +55,15 @@ Public Class LibraryTests
 
     <Fact>
     Public Sub AFolderThatDoesNotExistIsNotReady()
-        Dim d = Library(tree & "/missing", DialogResult.Yes, DialogResult.No, DialogResult.Cancel)
+        Dim d = Library(tree & "/missing", DialogResult.Yes, DialogResult.No, DialogResult.OK)
         Assert.True(Pump(Function() d.ListBox1.Items.Contains("Device not ready.")))
+        Assert.False(File.Exists("c:\go.bat"))
+        Assert.True(d.Button2.Enabled And d.Button3.Enabled)
+        Directory.CreateDirectory(tree)
+        d.fb.SelectedPath = tree
+        Answer(DialogResult.Yes, DialogResult.Cancel)
+        d.Button1.PerformClick()
+        Assert.Contains("Device not ready.", d.ListBox1.Items.Cast(Of String)())
         Assert.False(File.Exists("c:\go.bat"))
     End Sub
 End Class

@@ -27,6 +27,9 @@ Public Class PlayerTests
         Assert.Equal(movie, f.swf.Movie)
         Assert.True(Pump(Function() f.Label28.Text = "12", 8000), "frames per second: " & f.Label28.Text)
         Assert.Equal("50 seconds", f.estella.Text)
+        Answer(DialogResult.Cancel)
+        f.MenuItem50.PerformClick()
+        Assert.Equal("", f.swf.Movie)
     End Sub
 
     <Fact>

@@ -54,10 +54,15 @@ Module Ui
     Public Sub Answer(ByVal ParamArray results() As DialogResult)
         Dim q As New Queue(Of DialogResult)(results)
         Dim t As New Timer With {.Interval = 50}
+        Dim last As Form = Nothing
+        ' A dialog shown again can keep its last result, so only the form just answered is skipped.
         AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.DialogResult = DialogResult.None)
+                               Dim d = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f IsNot last)
                                If d Is Nothing Then Exit Sub
-                               d.DialogResult = q.Dequeue()
+                               last = d
+                               Dim r = q.Dequeue()
+                               ' OK is pressed on the dialog's own button, as a file dialog takes its file from that click.
+                               If r = DialogResult.OK AndAlso d.AcceptButton IsNot Nothing Then d.AcceptButton.PerformClick() Else d.DialogResult = r
                                If q.Count = 0 Then t.Stop()
                            End Sub
         t.Start()
