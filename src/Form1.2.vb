@@ -18,20 +18,20 @@ Imports System.Threading
 
 Partial Friend Class Form1
     Inherits Form
-    Public tits As String
-    Friend WithEvents teststr As System.Windows.Forms.TextBox
+    Public pageAddress As String
+    Friend WithEvents loadedPage As System.Windows.Forms.TextBox
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
-    Friend WithEvents fecal As System.Windows.Forms.TextBox
-    Public WithEvents c1 As System.Windows.Forms.Label
-    Public WithEvents c2 As System.Windows.Forms.Label
-    Friend WithEvents ofa As System.Timers.Timer
+    Friend WithEvents lastLink As System.Windows.Forms.TextBox
+    Public WithEvents openFile As System.Windows.Forms.Label
+    Public WithEvents openStream As System.Windows.Forms.Label
+    Friend WithEvents hideHint As System.Timers.Timer
     Friend WithEvents Redraw As System.Timers.Timer
 
     ''' <summary>
     ''' Loads the page into the browser, saves its source to a temp file, lists every line in
     ''' ListBox1 and collects the linked .swf addresses in ListBox2.
     ''' </summary>
-    Private Sub GoButt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButt.Click
+    Private Sub GoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButton.Click
 
         Dim webClient As New System.Net.WebClient
         Dim Ov, Cn, SC, lb As Object
@@ -42,11 +42,11 @@ Partial Friend Class Form1
         ' Any failing statement from here on is skipped, so a failed navigation or download does
         ' not stop the handler.
         On Error Resume Next
-        If tits <> "" Then
-            AxWebBrowser1.Navigate(tits)
+        If pageAddress <> "" Then
+            AxWebBrowser1.Navigate(pageAddress)
 
         Else
-            AxWebBrowser1.Navigate(locationa.Text)
+            AxWebBrowser1.Navigate(address.Text)
 
         End If
         Cursor.Current = Cursors.Default
@@ -56,18 +56,18 @@ Partial Friend Class Form1
         ' The last page's copy goes first, so a failed download lists nothing rather than that page.
         Kill("c:\afpdl.tmp")
 
-        If tits <> "" Then
-            If Strings.Left(locationa.Text, 3) <> "htt" Then
-                locationa.Text = "http://" & (locationa.Text)
+        If pageAddress <> "" Then
+            If Strings.Left(address.Text, 3) <> "htt" Then
+                address.Text = "http://" & (address.Text)
             End If
-            webClient.DownloadFile(tits, "c:\afpdl.tmp")
+            webClient.DownloadFile(pageAddress, "c:\afpdl.tmp")
 
         End If
-        If tits = "" Then
-            If Strings.Left(locationa.Text, 3) <> "htt" Then
-                locationa.Text = "http://" & (locationa.Text)
+        If pageAddress = "" Then
+            If Strings.Left(address.Text, 3) <> "htt" Then
+                address.Text = "http://" & (address.Text)
             End If
-            webClient.DownloadFile(locationa.Text, "c:\afpdl.tmp")
+            webClient.DownloadFile(address.Text, "c:\afpdl.tmp")
         End If
 
         ' Every call overwrites this same file, so the reader must be closed before the next load.
@@ -75,7 +75,7 @@ Partial Friend Class Form1
 
         ListBox1.Items.Clear()
         ListBox2.Items.Clear()
-        fecal.Text = ""
+        lastLink.Text = ""
 
         Do
             Ov = tex.ReadLine
@@ -84,18 +84,18 @@ Partial Friend Class Form1
             SC = HTMLsearch(Ov)
 
             ' A link that starts with / is joined to the site's root.
-            If Strings.Left(SC, 1) = "/" And (Strings.Right(locationa.Text, 1) = "/") Then
-                SC = New Uri(New Uri(locationa.Text), CStr(SC)).AbsoluteUri
+            If Strings.Left(SC, 1) = "/" And (Strings.Right(address.Text, 1) = "/") Then
+                SC = New Uri(New Uri(address.Text), CStr(SC)).AbsoluteUri
             End If
-            If Strings.Left(SC, 1) = "/" And (Strings.Right(locationa.Text, 1) <> "/") Then
-                SC = New Uri(New Uri(locationa.Text), CStr(SC)).AbsoluteUri
+            If Strings.Left(SC, 1) = "/" And (Strings.Right(address.Text, 1) <> "/") Then
+                SC = New Uri(New Uri(address.Text), CStr(SC)).AbsoluteUri
             End If
 
-            ' fecal.Text holds the last absolute link that was added, so a repeat of it is
+            ' lastLink.Text holds the last absolute link that was added, so a repeat of it is
             ' ignored.
-            If SC <> fecal.Text Then
+            If SC <> lastLink.Text Then
                 If (SC <> Nothing And Strings.Left(SC, 4) <> "http") = True Then
-                    lb = locationa.Text
+                    lb = address.Text
                     If (Strings.Right(lb, 1) <> "/") Then
                         Do
                             lb = Strings.Left(lb, Len(lb) - 1)
@@ -109,8 +109,8 @@ Partial Friend Class Form1
                         End If
                     End If
                     If (lb = "http://") Then
-                        If (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (locationa.Text + "/" + SC)) And ((Strings.Right((locationa.Text + "/" + SC), 4) = ".swf")) = True Then
-                            ListBox2.Items.Add(locationa.Text + "/" + SC)
+                        If (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (address.Text + "/" + SC)) And ((Strings.Right((address.Text + "/" + SC), 4) = ".swf")) = True Then
+                            ListBox2.Items.Add(address.Text + "/" + SC)
                         End If
                     End If
 
@@ -118,7 +118,7 @@ Partial Friend Class Form1
                 End If
                 If (SC <> Nothing And Strings.Left(SC, 4) = "http" And (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> SC) And Strings.Right(SC, 4) = ".swf") = True Then
                     ListBox2.Items.Add(SC)
-                    fecal.Text = SC
+                    lastLink.Text = SC
                 End If
             End If
 
@@ -136,14 +136,14 @@ Partial Friend Class Form1
         Return System.Text.RegularExpressions.Regex.Match(line, "(?:src|value|data)\s*=\s*[""']?([^""'\s>]+\.swf)(?=[""'\s>]|$)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value
     End Function
 
-    Private Sub locationa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles locationa.KeyPress
+    Private Sub address_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles address.KeyPress
         ' Chr(13) is Enter.
         If e.KeyChar = Chr(13) Then
             ' Cleared so the load takes the typed address, not the last page's.
-            tits = ""
-            GoButt_Click(Nothing, Nothing)
-            tits = locationa.Text
-            Me.AxWebBrowser1.Navigate(tits)
+            pageAddress = ""
+            GoButton_Click(Nothing, Nothing)
+            pageAddress = address.Text
+            Me.AxWebBrowser1.Navigate(pageAddress)
         End If
     End Sub
 
@@ -188,9 +188,9 @@ Partial Friend Class Form1
         Label24_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub ofa_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles ofa.Elapsed
+    Private Sub hideHint_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles hideHint.Elapsed
         Label11.Visible = False
-        ofa.Stop()
+        hideHint.Stop()
     End Sub
 
     Private Sub Label12_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label12.Click
@@ -217,30 +217,30 @@ Partial Friend Class Form1
         Label21_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub c2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles c2.MouseEnter
-        c2.BackColor() = Color.WhiteSmoke
+    Private Sub openStream_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles openStream.MouseEnter
+        openStream.BackColor() = Color.WhiteSmoke
     End Sub
-    Private Sub c2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c2.MouseLeave
-        c2.BackColor() = Color.LightGray
+    Private Sub openStream_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles openStream.MouseLeave
+        openStream.BackColor() = Color.LightGray
     End Sub
-    Private Sub c1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1.MouseEnter
-        c1.BackColor() = Color.WhiteSmoke
+    Private Sub openFile_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles openFile.MouseEnter
+        openFile.BackColor() = Color.WhiteSmoke
     End Sub
-    Private Sub c1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c1.MouseLeave
-        c1.BackColor() = Color.LightGray
+    Private Sub openFile_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles openFile.MouseLeave
+        openFile.BackColor() = Color.LightGray
     End Sub
 
     Private Sub Openopt_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Openopt.MouseEnter
         ' Hovering over the panel or Command8 stops the timer, so the panel stays open.
-        conclave.Stop()
+        hideOpenopt.Stop()
     End Sub
 
-    Private Sub conclave_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles conclave.Elapsed
+    Private Sub hideOpenopt_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles hideOpenopt.Elapsed
         Openopt.Visible = False
     End Sub
 
     Private Sub Command8_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Command8.MouseMove
-        conclave.Stop()
+        hideOpenopt.Stop()
     End Sub
 
     Private Sub Redraw_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles Redraw.Elapsed
@@ -264,25 +264,25 @@ Partial Friend Class Form1
 
     Private Sub AxWebBrowser1_NavigateComplete2(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_NavigateComplete2Event) Handles AxWebBrowser1.NavigateComplete2
         On Error Resume Next
-        locationa.Text = AxWebBrowser1.LocationURL
+        address.Text = AxWebBrowser1.LocationURL
     End Sub
 
     Private Sub AxWebBrowser1_TitleChange1(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_TitleChangeEvent) Handles AxWebBrowser1.TitleChange
-        ' teststr holds the last address that was processed, so a title change on the same page
+        ' loadedPage holds the last address that was processed, so a title change on the same page
         ' does not reload the lists.
-        If teststr.Text <> AxWebBrowser1.LocationURL Then
-            locationa.Text = AxWebBrowser1.LocationURL
-            ' tits keeps the full address to download, and the text box is trimmed to its
+        If loadedPage.Text <> AxWebBrowser1.LocationURL Then
+            address.Text = AxWebBrowser1.LocationURL
+            ' pageAddress keeps the full address to download, and the text box is trimmed to its
             ' directory so relative links resolve against it.
-            tits = locationa.Text
-            If (Strings.Right(locationa.Text, 1) <> "/") Then
+            pageAddress = address.Text
+            If (Strings.Right(address.Text, 1) <> "/") Then
                 Do
-                    locationa.Text = Strings.Left(locationa.Text, Len(locationa.Text) - 1)
-                Loop While (Strings.Right(locationa.Text, 1) <> "/") And Len(locationa.Text) > 0
+                    address.Text = Strings.Left(address.Text, Len(address.Text) - 1)
+                Loop While (Strings.Right(address.Text, 1) <> "/") And Len(address.Text) > 0
             End If
-            GoButt_Click(Nothing, Nothing)
+            GoButton_Click(Nothing, Nothing)
             ' The address is marked as processed only after the load.
-            teststr.Text = AxWebBrowser1.LocationURL
+            loadedPage.Text = AxWebBrowser1.LocationURL
         End If
     End Sub
 

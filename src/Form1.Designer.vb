@@ -5,7 +5,7 @@ Partial Class Form1
         InitializeComponent()
         version = "Advanced Flash Player"
         ' The cursor shows at the start, so Hide cursor has a state to change.
-        veta = "Show"
+        cursorState = "Show"
     End Sub
 
     'Form overrides dispose to clean up the component list.
@@ -18,7 +18,7 @@ Partial Class Form1
     Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
     Friend WithEvents MenuItem50 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem24 As System.Windows.Forms.MenuItem
-    Friend WithEvents BadgeIt As System.Windows.Forms.MenuItem
+    Friend WithEvents MediaLibrary As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem46 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem13 As System.Windows.Forms.MenuItem
@@ -48,7 +48,7 @@ Partial Class Form1
     Friend WithEvents Label32 As System.Windows.Forms.Label
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents Label33 As System.Windows.Forms.Label
-    Friend WithEvents GoButt As System.Windows.Forms.Button
+    Friend WithEvents GoButton As System.Windows.Forms.Button
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -63,10 +63,10 @@ Partial Class Form1
         Me.MenuItem1 = New System.Windows.Forms.MenuItem
         Me.MenuItem50 = New System.Windows.Forms.MenuItem
         Me.MenuItem24 = New System.Windows.Forms.MenuItem
-        Me.BadgeIt = New System.Windows.Forms.MenuItem
+        Me.MediaLibrary = New System.Windows.Forms.MenuItem
         Me.MenuItem46 = New System.Windows.Forms.MenuItem
         Me.MenuItem2 = New System.Windows.Forms.MenuItem
-        Me.Button1 = New System.Windows.Forms.MenuItem
+        Me.FullScreen = New System.Windows.Forms.MenuItem
         Me.MenuItem5 = New System.Windows.Forms.MenuItem
         Me.MenuItem27 = New System.Windows.Forms.MenuItem
         Me.MenuItem48 = New System.Windows.Forms.MenuItem
@@ -86,11 +86,11 @@ Partial Class Form1
         Me.Framespersecond = New System.Windows.Forms.Timer(Me.components)
         Me.fadein = New System.Windows.Forms.Timer(Me.components)
         Me.stepper = New System.Windows.Forms.Timer(Me.components)
-        Me.FATFF = New System.Windows.Forms.Timer(Me.components)
+        Me.FrameFF = New System.Windows.Forms.Timer(Me.components)
         Me.TenFF = New System.Timers.Timer
         Me.TenREW = New System.Timers.Timer
-        Me.conclave = New System.Timers.Timer
-        Me.ofa = New System.Timers.Timer
+        Me.hideOpenopt = New System.Timers.Timer
+        Me.hideHint = New System.Timers.Timer
         Me.Redraw = New System.Timers.Timer
         Me.cdi = New System.Windows.Forms.OpenFileDialog
         Me.swf = New AxShockwaveFlashObjects.AxShockwaveFlash
@@ -111,15 +111,15 @@ Partial Class Form1
         Me.lblFps = New System.Windows.Forms.Label
         Me.Label28 = New System.Windows.Forms.Label
         Me.lblLength = New System.Windows.Forms.Label
-        Me.estella = New System.Windows.Forms.Label
+        Me.movieLength = New System.Windows.Forms.Label
         Me.lblLeft = New System.Windows.Forms.Label
-        Me.rennies = New System.Windows.Forms.Label
+        Me.timeLeft = New System.Windows.Forms.Label
         Me.Label27 = New System.Windows.Forms.Label
         Me.Command8 = New System.Windows.Forms.Label
         Me.Label9 = New System.Windows.Forms.Label
         Me.Openopt = New System.Windows.Forms.Panel
-        Me.c1 = New System.Windows.Forms.Label
-        Me.c2 = New System.Windows.Forms.Label
+        Me.openFile = New System.Windows.Forms.Label
+        Me.openStream = New System.Windows.Forms.Label
         Me.browse = New System.Windows.Forms.Panel
         Me.Label12 = New System.Windows.Forms.Label
         Me.Label14 = New System.Windows.Forms.Label
@@ -128,19 +128,19 @@ Partial Class Form1
         Me.Label30 = New System.Windows.Forms.Label
         Me.Label33 = New System.Windows.Forms.Label
         Me.Label11 = New System.Windows.Forms.Label
-        Me.locationa = New System.Windows.Forms.TextBox
-        Me.GoButt = New System.Windows.Forms.Button
+        Me.address = New System.Windows.Forms.TextBox
+        Me.GoButton = New System.Windows.Forms.Button
         Me.AxWebBrowser1 = New AxSHDocVw.AxWebBrowser
         Me.Label6 = New System.Windows.Forms.Label
         Me.ListBox2 = New System.Windows.Forms.ListBox
         Me.ListBox1 = New System.Windows.Forms.ListBox
-        Me.teststr = New System.Windows.Forms.TextBox
-        Me.fecal = New System.Windows.Forms.TextBox
+        Me.loadedPage = New System.Windows.Forms.TextBox
+        Me.lastLink = New System.Windows.Forms.TextBox
         CType(Me.MainTimer, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.TenFF, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.TenREW, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.conclave, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ofa, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.hideOpenopt, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.hideHint, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Redraw, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.slider, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Label15.SuspendLayout()
@@ -156,7 +156,7 @@ Partial Class Form1
         'MenuItem1
         '
         Me.MenuItem1.Index = 0
-        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem50, Me.MenuItem24, Me.BadgeIt, Me.MenuItem46})
+        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem50, Me.MenuItem24, Me.MediaLibrary, Me.MenuItem46})
         Me.MenuItem1.Text = "&File"
         '
         'MenuItem50
@@ -169,10 +169,10 @@ Partial Class Form1
         Me.MenuItem24.Index = 1
         Me.MenuItem24.Text = "Open stream..."
         '
-        'BadgeIt
+        'MediaLibrary
         '
-        Me.BadgeIt.Index = 2
-        Me.BadgeIt.Text = "Media library"
+        Me.MediaLibrary.Index = 2
+        Me.MediaLibrary.Text = "Media library"
         '
         'MenuItem46
         '
@@ -182,14 +182,14 @@ Partial Class Form1
         'MenuItem2
         '
         Me.MenuItem2.Index = 1
-        Me.MenuItem2.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.Button1, Me.MenuItem5, Me.MenuItem27, Me.MenuItem48, Me.MenuItem13})
+        Me.MenuItem2.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.FullScreen, Me.MenuItem5, Me.MenuItem27, Me.MenuItem48, Me.MenuItem13})
         Me.MenuItem2.Text = "&View"
         '
-        'Button1
+        'FullScreen
         '
-        Me.Button1.Index = 0
-        Me.Button1.Shortcut = System.Windows.Forms.Shortcut.F11
-        Me.Button1.Text = "Full screen"
+        Me.FullScreen.Index = 0
+        Me.FullScreen.Shortcut = System.Windows.Forms.Shortcut.F11
+        Me.FullScreen.Text = "Full screen"
         '
         'MenuItem5
         '
@@ -292,9 +292,9 @@ Partial Class Form1
         '
         Me.stepper.Interval = 250
         '
-        'FATFF
+        'FrameFF
         '
-        Me.FATFF.Interval = 10
+        Me.FrameFF.Interval = 10
         '
         'TenFF
         '
@@ -306,16 +306,16 @@ Partial Class Form1
         Me.TenREW.Interval = 10
         Me.TenREW.SynchronizingObject = Me
         '
-        'conclave
+        'hideOpenopt
         '
-        Me.conclave.Interval = 3000
-        Me.conclave.SynchronizingObject = Me
+        Me.hideOpenopt.Interval = 3000
+        Me.hideOpenopt.SynchronizingObject = Me
         '
-        'ofa
+        'hideHint
         '
-        Me.ofa.Enabled = True
-        Me.ofa.Interval = 5000
-        Me.ofa.SynchronizingObject = Me
+        Me.hideHint.Enabled = True
+        Me.hideHint.Interval = 5000
+        Me.hideHint.SynchronizingObject = Me
         '
         'Redraw
         '
@@ -402,9 +402,9 @@ Partial Class Form1
         Me.Panel1.Controls.Add(Me.lblFps)
         Me.Panel1.Controls.Add(Me.Label28)
         Me.Panel1.Controls.Add(Me.lblLength)
-        Me.Panel1.Controls.Add(Me.estella)
+        Me.Panel1.Controls.Add(Me.movieLength)
         Me.Panel1.Controls.Add(Me.lblLeft)
-        Me.Panel1.Controls.Add(Me.rennies)
+        Me.Panel1.Controls.Add(Me.timeLeft)
         Me.Panel1.Controls.Add(Me.Label27)
         Me.Panel1.Controls.Add(Me.Command8)
         Me.Panel1.Controls.Add(Me.Label9)
@@ -542,14 +542,14 @@ Partial Class Form1
         Me.lblLength.TabIndex = 10
         Me.lblLength.Text = "Length:"
         '
-        'estella
+        'movieLength
         '
-        Me.estella.ForeColor = System.Drawing.Color.Black
-        Me.estella.Location = New System.Drawing.Point(106, 190)
-        Me.estella.Name = "estella"
-        Me.estella.Size = New System.Drawing.Size(86, 16)
-        Me.estella.TabIndex = 11
-        Me.estella.Text = "0 seconds"
+        Me.movieLength.ForeColor = System.Drawing.Color.Black
+        Me.movieLength.Location = New System.Drawing.Point(106, 190)
+        Me.movieLength.Name = "movieLength"
+        Me.movieLength.Size = New System.Drawing.Size(86, 16)
+        Me.movieLength.TabIndex = 11
+        Me.movieLength.Text = "0 seconds"
         '
         'lblLeft
         '
@@ -560,14 +560,14 @@ Partial Class Form1
         Me.lblLeft.TabIndex = 12
         Me.lblLeft.Text = "Time left:"
         '
-        'rennies
+        'timeLeft
         '
-        Me.rennies.ForeColor = System.Drawing.Color.Black
-        Me.rennies.Location = New System.Drawing.Point(106, 208)
-        Me.rennies.Name = "rennies"
-        Me.rennies.Size = New System.Drawing.Size(86, 16)
-        Me.rennies.TabIndex = 13
-        Me.rennies.Text = "0 seconds"
+        Me.timeLeft.ForeColor = System.Drawing.Color.Black
+        Me.timeLeft.Location = New System.Drawing.Point(106, 208)
+        Me.timeLeft.Name = "timeLeft"
+        Me.timeLeft.Size = New System.Drawing.Size(86, 16)
+        Me.timeLeft.TabIndex = 13
+        Me.timeLeft.Text = "0 seconds"
         '
         'Label27
         '
@@ -612,37 +612,37 @@ Partial Class Form1
         '
         Me.Openopt.BackColor = System.Drawing.Color.SteelBlue
         Me.Openopt.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Openopt.Controls.Add(Me.c1)
-        Me.Openopt.Controls.Add(Me.c2)
+        Me.Openopt.Controls.Add(Me.openFile)
+        Me.Openopt.Controls.Add(Me.openStream)
         Me.Openopt.Location = New System.Drawing.Point(6, 290)
         Me.Openopt.Name = "Openopt"
         Me.Openopt.Size = New System.Drawing.Size(186, 54)
         Me.Openopt.TabIndex = 17
         Me.Openopt.Visible = False
         '
-        'c1
+        'openFile
         '
-        Me.c1.BackColor = System.Drawing.Color.LightGray
-        Me.c1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.c1.ForeColor = System.Drawing.Color.Black
-        Me.c1.Location = New System.Drawing.Point(2, 2)
-        Me.c1.Name = "c1"
-        Me.c1.Size = New System.Drawing.Size(180, 23)
-        Me.c1.TabIndex = 0
-        Me.c1.Text = "Open file"
-        Me.c1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.openFile.BackColor = System.Drawing.Color.LightGray
+        Me.openFile.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.openFile.ForeColor = System.Drawing.Color.Black
+        Me.openFile.Location = New System.Drawing.Point(2, 2)
+        Me.openFile.Name = "openFile"
+        Me.openFile.Size = New System.Drawing.Size(180, 23)
+        Me.openFile.TabIndex = 0
+        Me.openFile.Text = "Open file"
+        Me.openFile.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'c2
+        'openStream
         '
-        Me.c2.BackColor = System.Drawing.Color.LightGray
-        Me.c2.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.c2.ForeColor = System.Drawing.Color.Black
-        Me.c2.Location = New System.Drawing.Point(2, 27)
-        Me.c2.Name = "c2"
-        Me.c2.Size = New System.Drawing.Size(180, 23)
-        Me.c2.TabIndex = 1
-        Me.c2.Text = "Open stream"
-        Me.c2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.openStream.BackColor = System.Drawing.Color.LightGray
+        Me.openStream.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.openStream.ForeColor = System.Drawing.Color.Black
+        Me.openStream.Location = New System.Drawing.Point(2, 27)
+        Me.openStream.Name = "openStream"
+        Me.openStream.Size = New System.Drawing.Size(180, 23)
+        Me.openStream.TabIndex = 1
+        Me.openStream.Text = "Open stream"
+        Me.openStream.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'browse
         '
@@ -654,14 +654,14 @@ Partial Class Form1
         Me.browse.Controls.Add(Me.Label30)
         Me.browse.Controls.Add(Me.Label33)
         Me.browse.Controls.Add(Me.Label11)
-        Me.browse.Controls.Add(Me.locationa)
-        Me.browse.Controls.Add(Me.GoButt)
+        Me.browse.Controls.Add(Me.address)
+        Me.browse.Controls.Add(Me.GoButton)
         Me.browse.Controls.Add(Me.AxWebBrowser1)
         Me.browse.Controls.Add(Me.Label6)
         Me.browse.Controls.Add(Me.ListBox2)
         Me.browse.Controls.Add(Me.ListBox1)
-        Me.browse.Controls.Add(Me.teststr)
-        Me.browse.Controls.Add(Me.fecal)
+        Me.browse.Controls.Add(Me.loadedPage)
+        Me.browse.Controls.Add(Me.lastLink)
         Me.browse.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.browse.Location = New System.Drawing.Point(0, 16)
         Me.browse.Name = "browse"
@@ -756,24 +756,24 @@ Partial Class Form1
         Me.Label11.TabIndex = 6
         Me.Label11.Text = "Type an address and press Enter"
         '
-        'locationa
+        'address
         '
-        Me.locationa.Location = New System.Drawing.Point(8, 50)
-        Me.locationa.Name = "locationa"
-        Me.locationa.Size = New System.Drawing.Size(620, 21)
-        Me.locationa.TabIndex = 7
-        Me.locationa.Text = ""
+        Me.address.Location = New System.Drawing.Point(8, 50)
+        Me.address.Name = "address"
+        Me.address.Size = New System.Drawing.Size(620, 21)
+        Me.address.TabIndex = 7
+        Me.address.Text = ""
         '
-        'GoButt
+        'GoButton
         '
-        Me.GoButt.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.GoButt.BackColor = System.Drawing.Color.Gainsboro
-        Me.GoButt.ForeColor = System.Drawing.Color.Black
-        Me.GoButt.Location = New System.Drawing.Point(636, 48)
-        Me.GoButt.Name = "GoButt"
-        Me.GoButt.Size = New System.Drawing.Size(56, 24)
-        Me.GoButt.TabIndex = 8
-        Me.GoButt.Text = "Go"
+        Me.GoButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GoButton.BackColor = System.Drawing.Color.Gainsboro
+        Me.GoButton.ForeColor = System.Drawing.Color.Black
+        Me.GoButton.Location = New System.Drawing.Point(636, 48)
+        Me.GoButton.Name = "GoButton"
+        Me.GoButton.Size = New System.Drawing.Size(56, 24)
+        Me.GoButton.TabIndex = 8
+        Me.GoButton.Text = "Go"
         '
         'AxWebBrowser1
         '
@@ -818,23 +818,23 @@ Partial Class Form1
         Me.ListBox1.Size = New System.Drawing.Size(352, 56)
         Me.ListBox1.TabIndex = 12
         '
-        'teststr
+        'loadedPage
         '
-        Me.teststr.Location = New System.Drawing.Point(700, 6)
-        Me.teststr.Name = "teststr"
-        Me.teststr.Size = New System.Drawing.Size(20, 21)
-        Me.teststr.TabIndex = 13
-        Me.teststr.Text = ""
-        Me.teststr.Visible = False
+        Me.loadedPage.Location = New System.Drawing.Point(700, 6)
+        Me.loadedPage.Name = "loadedPage"
+        Me.loadedPage.Size = New System.Drawing.Size(20, 21)
+        Me.loadedPage.TabIndex = 13
+        Me.loadedPage.Text = ""
+        Me.loadedPage.Visible = False
         '
-        'fecal
+        'lastLink
         '
-        Me.fecal.Location = New System.Drawing.Point(724, 6)
-        Me.fecal.Name = "fecal"
-        Me.fecal.Size = New System.Drawing.Size(20, 21)
-        Me.fecal.TabIndex = 14
-        Me.fecal.Text = ""
-        Me.fecal.Visible = False
+        Me.lastLink.Location = New System.Drawing.Point(724, 6)
+        Me.lastLink.Name = "lastLink"
+        Me.lastLink.Size = New System.Drawing.Size(20, 21)
+        Me.lastLink.TabIndex = 14
+        Me.lastLink.Text = ""
+        Me.lastLink.Visible = False
         '
         'cdi
         '
@@ -858,8 +858,8 @@ Partial Class Form1
         CType(Me.MainTimer, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.TenFF, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.TenREW, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.conclave, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ofa, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.hideOpenopt, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.hideHint, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Redraw, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.slider, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Label15.ResumeLayout(False)

@@ -22,12 +22,12 @@ Partial Class Form1
     Public h As String
     Public t As String
     Public l As String
-    Public SBco As String
-    Public blog As String
-    Public veta As String
+    Public panelShown As String
+    Public lastFrame As String
+    Public cursorState As String
     Public oldbrowsed As String
     Public version As String
-    Public WithEvents FATFF As System.Windows.Forms.Timer
+    Public WithEvents FrameFF As System.Windows.Forms.Timer
     Public WithEvents Label28 As System.Windows.Forms.Label
     Public WithEvents Picture2 As System.Windows.Forms.Panel
     Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
@@ -36,9 +36,9 @@ Partial Class Form1
     Friend WithEvents cdi As System.Windows.Forms.OpenFileDialog
     Friend WithEvents MenuItem21 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem15 As System.Windows.Forms.MenuItem
-    Friend WithEvents Button1 As System.Windows.Forms.MenuItem
-    Public WithEvents estella As System.Windows.Forms.Label
-    Public WithEvents rennies As System.Windows.Forms.Label
+    Friend WithEvents FullScreen As System.Windows.Forms.MenuItem
+    Public WithEvents movieLength As System.Windows.Forms.Label
+    Public WithEvents timeLeft As System.Windows.Forms.Label
     Friend WithEvents MenuItem28 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem34 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem35 As System.Windows.Forms.MenuItem
@@ -52,7 +52,7 @@ Partial Class Form1
     Friend WithEvents Label21 As System.Windows.Forms.Label
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents browse As System.Windows.Forms.Panel
-    Friend WithEvents locationa As System.Windows.Forms.TextBox
+    Friend WithEvents address As System.Windows.Forms.TextBox
     Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
     Friend WithEvents stepper As System.Windows.Forms.Timer
     Friend WithEvents Openopt As System.Windows.Forms.Panel
@@ -60,7 +60,7 @@ Partial Class Form1
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents conclave As System.Timers.Timer
+    Friend WithEvents hideOpenopt As System.Timers.Timer
     Friend WithEvents slider As System.Windows.Forms.TrackBar
     Friend WithEvents AxWebBrowser1 As AxSHDocVw.AxWebBrowser
 
@@ -71,7 +71,7 @@ Partial Class Form1
     ''' those were filled on the way in. Any conversion or control error is skipped by On Error
     ''' Resume Next.
     ''' </summary>
-    Public Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Public Sub FullScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FullScreen.Click
         Dim r As Object
         On Error Resume Next
         ' Closes the browser panel first if it is open, so the movie is what ends up on screen.
@@ -80,16 +80,16 @@ Partial Class Form1
         ' window.
         If Me.FormBorderStyle = FormBorderStyle.None Then
             Me.Hide()
-            Button1.Visible = True
+            FullScreen.Visible = True
             Label15.Visible = True
             MenuItem1.Visible = True
             MenuItem2.Visible = True
             MenuItem3.Visible = True
             MenuItem21.Visible = True
             MenuItem15.Visible = True
-            ' SBco holds whether Panel1 was showing before full screen hid it.
-            If SBco = "YES" Then Panel1.Visible = True
-            If SBco = "NO" Then Panel1.Visible = False
+            ' panelShown holds whether Panel1 was showing before full screen hid it.
+            If panelShown = "YES" Then Panel1.Visible = True
+            If panelShown = "NO" Then Panel1.Visible = False
             Me.Width = CInt(w)
             Me.Height = CInt(h)
             Me.Top = CInt(t)
@@ -98,16 +98,16 @@ Partial Class Form1
             Me.TopMost = False
             Me.Show()
             
-            ' Cursor.Show and Cursor.Hide are counted by Windows, so unmatched calls pile up. veta
+            ' Cursor.Show and Cursor.Hide are counted by Windows, so unmatched calls pile up. cursorState
             ' records the current state so the menu handlers only call the one that changes it.
-            If veta = "Hide" Then Cursor.Show()
-            veta = "Show"
+            If cursorState = "Hide" Then Cursor.Show()
+            cursorState = "Show"
         ElseIf Me.FormBorderStyle <> FormBorderStyle.None Then
             ' Set to Normal before the bounds are read, so the saved values are those of the
             ' normal window.
             Me.WindowState = FormWindowState.Normal
-            If Panel1.Visible = True Then SBco = "YES"
-            If Panel1.Visible = False Then SBco = "NO"
+            If Panel1.Visible = True Then panelShown = "YES"
+            If Panel1.Visible = False Then panelShown = "NO"
             Me.Hide()
             Picture2.Visible = False
             MenuItem1.Visible = False
@@ -116,7 +116,7 @@ Partial Class Form1
             MenuItem21.Visible = False
             MenuItem15.Visible = False
             Panel1.Visible = False
-            Button1.Visible = False
+            FullScreen.Visible = False
             ' Saved before Left and Top are zeroed below, or the restore would return to the
             ' corner.
             w = Me.Width
@@ -132,7 +132,7 @@ Partial Class Form1
             ' MenuItem40 is the option to hide the cursor in full screen.
             If MenuItem40.Checked = True Then
                 Cursor.Hide()
-                veta = "Hide"
+                cursorState = "Hide"
             End If
         End If
 
@@ -162,21 +162,21 @@ Partial Class Form1
 
         On Error Resume Next
         On Error Resume Next
-        ' blog holds the frame seen on the previous tick, so this is the frames advanced per tick.
-        Label28.Text = CStr(swf.CurrentFrame() - blog)
-        blog = CStr(swf.CurrentFrame)
+        ' lastFrame holds the frame seen on the previous tick, so this is the frames advanced per tick.
+        Label28.Text = CStr(swf.CurrentFrame() - lastFrame)
+        lastFrame = CStr(swf.CurrentFrame)
         ' Total length is total frames divided by that rate, e.g. 600 frames at 12 gives 50. With
         ' a rate of 0 the division fails and the error is skipped.
-        estella.Text = CStr(Int(swf.TotalFrames \ CDbl(Label28.Text)))
+        movieLength.Text = CStr(Int(swf.TotalFrames \ CDbl(Label28.Text)))
         ' Values of 1 or less show as 0.
-        If estella.Text <= 1 Then estella.Text = "0"
-        If estella.Text = "" Then estella.Text = "0"
-        estella.Text = estella.Text & " seconds"
+        If movieLength.Text <= 1 Then movieLength.Text = "0"
+        If movieLength.Text = "" Then movieLength.Text = "0"
+        movieLength.Text = movieLength.Text & " seconds"
         ' Time left counts only the remaining frames, e.g. frame 240 of 600 at 12 gives 30.
-        rennies.Text = CStr(Int((swf.TotalFrames - swf.CurrentFrame) \ CDbl(Label28.Text)))
-        If rennies.Text <= 1 Then rennies.Text = "0"
-        If rennies.Text = "" Then rennies.Text = "0"
-        rennies.Text = rennies.Text & " seconds"
+        timeLeft.Text = CStr(Int((swf.TotalFrames - swf.CurrentFrame) \ CDbl(Label28.Text)))
+        If timeLeft.Text <= 1 Then timeLeft.Text = "0"
+        If timeLeft.Text = "" Then timeLeft.Text = "0"
+        timeLeft.Text = timeLeft.Text & " seconds"
     End Sub
 
     Private Sub Main_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles MainTimer.Elapsed
@@ -188,14 +188,14 @@ Partial Class Form1
         On Error Resume Next
         slider.Maximum = swf.TotalFrames
         slider.Value = swf.CurrentFrame
-        Label11.Width = locationa.Width - 4
+        Label11.Width = address.Width - 4
         Label6.Top = ListBox2.Top - Label6.Height
         Label6.Left = ListBox2.Left
         browse.Top = 16
         browse.Left = 0
         browse.Width = Me.Width
         browse.Height = Me.Height - 70
-        locationa.Width = browse.Width - 180
+        address.Width = browse.Width - 180
         AxWebBrowser1.Width = browse.Width - 60
         AxWebBrowser1.Height = browse.Height - 175
         ' Runs on every tick, so the movie cannot keep playing while the browser panel is shown.
@@ -253,7 +253,7 @@ Partial Class Form1
 
 
 
-    Private Sub BadgeIt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BadgeIt.Click
+    Private Sub MediaLibrary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MediaLibrary.Click
         ' dropper form opening code
         On Error Resume Next
 
@@ -279,7 +279,7 @@ L0:
     Private Sub MenuItem34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem34.Click
         On Error Resume Next
         ' MenuItem34 and MenuItem35 are exclusive. After a click exactly one is checked, and
-        ' Label36_MouseDown uses it to pick FATFF or TenFF.
+        ' Label36_MouseDown uses it to pick FrameFF or TenFF.
         If MenuItem34.Checked = True Then MenuItem34.Checked = False : MenuItem35.Checked = True : Exit Sub
         If MenuItem34.Checked = False Then MenuItem34.Checked = True : MenuItem35.Checked = False Else
     End Sub
@@ -311,20 +311,20 @@ L0:
 
     Private Sub MenuItem37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem37.Click
         On Error Resume Next
-        If veta = "Hide" Then
+        If cursorState = "Hide" Then
             ' With cursor hiding on in full screen, the cursor stays as it is.
             If Me.FormBorderStyle = FormBorderStyle.None Then If MenuItem40.Checked = True Then Exit Sub
             Cursor.Show()
-            veta = "Show"
+            cursorState = "Show"
         End If
     End Sub
 
     Private Sub MenuItem38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem38.Click
         On Error Resume Next
-        If veta = "Show" Then
+        If cursorState = "Show" Then
             If Me.FormBorderStyle = FormBorderStyle.None Then If MenuItem40.Checked = True Then Exit Sub
             Cursor.Hide()
-            veta = "Hide"
+            cursorState = "Hide"
         End If
     End Sub
 
@@ -399,7 +399,7 @@ L0:
 
     Private Sub Label27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label27.Click
         On Error Resume Next
-        Button1_Click(Button1, e)
+        FullScreen_Click(FullScreen, e)
     End Sub
 
     Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -410,7 +410,7 @@ L0:
 
     Private Sub Label36_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label36.MouseDown
         On Error Resume Next
-        If MenuItem34.Checked = True Then FATFF.Interval = 10 : FATFF.Enabled = True
+        If MenuItem34.Checked = True Then FrameFF.Interval = 10 : FrameFF.Enabled = True
         If MenuItem35.Checked = True Then TenFF.Interval = 10 : TenFF.Enabled = True
     End Sub
 
@@ -419,11 +419,11 @@ L0:
     ''' </summary>
     Private Sub Label36_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label36.MouseUp
         On Error Resume Next
-        FATFF.Enabled = False
+        FrameFF.Enabled = False
         TenFF.Enabled = False
     End Sub
 
-    Private Sub FATFF_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FATFF.Tick
+    Private Sub FrameFF_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FrameFF.Tick
         On Error Resume Next
         swf.Forward()
     End Sub
@@ -447,7 +447,7 @@ L0:
         If swf.Playing = False Then swf.Play() : stepper.Enabled = False Else
     End Sub
 
-    Private Sub c1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c1.Click
+    Private Sub openFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles openFile.Click
         Openopt.Visible = False
         Dim a As String
         ' Any error, including in the dialog, ends the handler silently at runexe.
@@ -488,7 +488,7 @@ runexe:
 
     End Sub
 
-    Private Sub c2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c2.Click
+    Private Sub openStream_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles openStream.Click
         On Error Resume Next
         Openopt.Visible = False
         Dim a As New choosestream
@@ -497,18 +497,18 @@ runexe:
 
     Private Sub Panel1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseMove
         On Error Resume Next
-        conclave.Start()
+        hideOpenopt.Start()
     End Sub
 
     Private Sub MenuItem24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem24.Click
         On Error Resume Next
         ' The handler does not use its arguments, so Nothing is passed.
-        c2_Click(Nothing, Nothing)
+        openStream_Click(Nothing, Nothing)
     End Sub
 
     Private Sub MenuItem50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem50.Click
         On Error Resume Next
-        c1_Click(Nothing, Nothing)
+        openFile_Click(Nothing, Nothing)
     End Sub
 
     Private Sub Label21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label21.Click
@@ -516,7 +516,7 @@ runexe:
         ' Acts only while the browser is shown. It keeps the browser's current address in
         ' oldbrowsed so Label24_Click can return to it, then sends the browser to the landing
         ' page.
-        If browse.Visible = True Then oldbrowsed = AxWebBrowser1.LocationURL : AxWebBrowser1.Navigate("http://www.obravik.co.uk/landing.htm") : locationa.Text = "http://www.obravik.co.uk/landing.htm" Else Exit Sub
+        If browse.Visible = True Then oldbrowsed = AxWebBrowser1.LocationURL : AxWebBrowser1.Navigate("http://www.obravik.co.uk/landing.htm") : address.Text = "http://www.obravik.co.uk/landing.htm" Else Exit Sub
         browse.Visible = False
         Label21.ForeColor = Color.White
         Label24.ForeColor = Color.Black
@@ -533,7 +533,7 @@ runexe:
         browse.Visible = True
         browse.Top = 16
         ' Reopens the last page seen, or the landing page on first use.
-        If oldbrowsed <> "" Then AxWebBrowser1.Navigate(oldbrowsed) : locationa.Text = oldbrowsed Else AxWebBrowser1.Navigate("http://www.obravik.co.uk/landing.htm") : locationa.Text = "http://www.obravik.co.uk/landing.htm"
+        If oldbrowsed <> "" Then AxWebBrowser1.Navigate(oldbrowsed) : address.Text = oldbrowsed Else AxWebBrowser1.Navigate("http://www.obravik.co.uk/landing.htm") : address.Text = "http://www.obravik.co.uk/landing.htm"
         Label21.BackColor = Color.Transparent
         Label24.BackColor = Color.SteelBlue
         Label21.ForeColor = Color.Black
@@ -558,7 +558,7 @@ runexe:
         Label24.BackColor = Color.Transparent
         Label21.ForeColor = Color.White
         Label24.ForeColor = Color.Black
-        oldbrowsed = AxWebBrowser1.LocationURL : AxWebBrowser1.Navigate("http://www.obravik.co.uk/landing.htm") : locationa.Text = "http://www.obravik.co.uk/landing.htm"
+        oldbrowsed = AxWebBrowser1.LocationURL : AxWebBrowser1.Navigate("http://www.obravik.co.uk/landing.htm") : address.Text = "http://www.obravik.co.uk/landing.htm"
     End Sub
 
 #End Region

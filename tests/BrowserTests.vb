@@ -18,13 +18,13 @@ Public Class BrowserTests
         pages("/dir/movies/one.swf") = SwfBytes(30, 10)
         Raise(f.Label9, "OnClick")
         Assert.True(f.browse.Visible)
-        f.locationa.Text = root & "dir/page.html"
-        Raise(f.locationa, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+        f.address.Text = root & "dir/page.html"
+        Raise(f.address, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
         Assert.Equal(7, f.ListBox1.Items.Count)
         Assert.Equal("<p>no movie here</p>", f.ListBox1.Items(2))
         Dim found = {root & "dir/movies/one.swf", root & "other/two.swf", root & "dir/movies/one.swf", root & "top.swf"}
         Assert.Equal(found, f.ListBox2.Items.Cast(Of String)())
-        Assert.True(Pump(Function() f.teststr.Text = root & "dir/page.html"))
+        Assert.True(Pump(Function() f.loadedPage.Text = root & "dir/page.html"))
         Assert.Equal(found, f.ListBox2.Items.Cast(Of String)())
 
         f.ListBox2.SelectedItem = found(0)
@@ -42,15 +42,15 @@ Public Class BrowserTests
         pages("/b.html") = Encoding.ASCII.GetBytes("<embed src=""" & root & "b.swf"">")
         Raise(f.Label9, "OnClick")
         For Each page In {"a", "b"}
-            f.locationa.Text = root & page & ".html"
-            Raise(f.locationa, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
-            Assert.True(Pump(Function() f.teststr.Text = root & page & ".html"))
+            f.address.Text = root & page & ".html"
+            Raise(f.address, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+            Assert.True(Pump(Function() f.loadedPage.Text = root & page & ".html"))
         Next
         Raise(f.Label12, "OnClick")
-        Assert.True(Pump(Function() f.locationa.Text = root & "a.html"))
+        Assert.True(Pump(Function() f.address.Text = root & "a.html"))
         Assert.Equal({root & "a.swf"}, f.ListBox2.Items.Cast(Of String)())
         Raise(f.Label14, "OnClick")
-        Assert.True(Pump(Function() f.locationa.Text = root & "b.html"))
+        Assert.True(Pump(Function() f.address.Text = root & "b.html"))
         Assert.Equal({root & "b.swf"}, f.ListBox2.Items.Cast(Of String)())
     End Sub
 End Class

@@ -19,7 +19,7 @@ Public Class LibraryTests
     End Sub
 
     Private Function Library(ByVal folder As String, ByVal ParamArray answers() As DialogResult) As AFPdotNET.dropper
-        f.BadgeIt.PerformClick()
+        f.MediaLibrary.PerformClick()
         Dim d = Open(Of AFPdotNET.dropper)()
         d.fb.SelectedPath = folder
         Answer(answers)

@@ -10,12 +10,12 @@ Public Class PlayerTests
         Assert.True(Pump(Function() f.slider.Maximum = 100))
         Assert.True(f.swf.Playing)
         Assert.True(Pump(Function() Val(f.Label28.Text) >= 10, 3000), "frames per second: " & f.Label28.Text)
-        Assert.Equal(Int(100 / CDbl(f.Label28.Text)) & " seconds", f.estella.Text)
-        Assert.EndsWith(" seconds", f.rennies.Text)
+        Assert.Equal(Int(100 / CDbl(f.Label28.Text)) & " seconds", f.movieLength.Text)
+        Assert.EndsWith(" seconds", f.timeLeft.Text)
         Raise(f.Label3, "OnClick")
         Assert.True(Pump(Function() f.Label28.Text = "0"))
-        Assert.Equal("0 seconds", f.estella.Text)
-        Assert.Equal("0 seconds", f.rennies.Text)
+        Assert.Equal("0 seconds", f.movieLength.Text)
+        Assert.Equal("0 seconds", f.timeLeft.Text)
     End Sub
 
     <Fact>
@@ -26,7 +26,7 @@ Public Class PlayerTests
         f.MenuItem50.PerformClick()
         Assert.Equal(movie, f.swf.Movie)
         Assert.True(Pump(Function() f.Label28.Text = "12", 8000), "frames per second: " & f.Label28.Text)
-        Assert.Equal("50 seconds", f.estella.Text)
+        Assert.Equal("50 seconds", f.movieLength.Text)
         Answer(DialogResult.Cancel)
         f.MenuItem50.PerformClick()
         Assert.Equal("", f.swf.Movie)
@@ -92,12 +92,12 @@ Public Class PlayerTests
     Public Sub FullScreenAndBackByTheShortcut()
         f.WindowState = FormWindowState.Normal
         Dim bounds = f.Bounds
-        Assert.NotEqual(Shortcut.None, f.Button1.Shortcut)
-        f.Button1.PerformClick()
+        Assert.NotEqual(Shortcut.None, f.FullScreen.Shortcut)
+        f.FullScreen.PerformClick()
         Assert.Equal(FormBorderStyle.None, f.FormBorderStyle)
         Assert.Equal(Screen.PrimaryScreen.Bounds.Width, f.Width)
         Assert.False(f.MenuItem1.Visible Or f.MenuItem15.Visible Or f.Panel1.Visible)
-        f.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New Message, CType(f.Button1.Shortcut, Keys)})
+        f.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New Message, CType(f.FullScreen.Shortcut, Keys)})
         Assert.Equal(FormBorderStyle.Sizable, f.FormBorderStyle)
         Assert.True(f.MenuItem1.Visible And f.Panel1.Visible)
         Assert.Equal(bounds.Location, f.Location)
@@ -130,9 +130,9 @@ Public Class PlayerTests
         f.MenuItem48.PerformClick()
         Assert.False(f.TopMost)
         f.MenuItem38.PerformClick()
-        Assert.Equal("Hide", f.veta)
+        Assert.Equal("Hide", f.cursorState)
         f.MenuItem37.PerformClick()
-        Assert.Equal("Show", f.veta)
+        Assert.Equal("Show", f.cursorState)
     End Sub
 
     <Fact>
