@@ -9,7 +9,6 @@ Imports System.Timers
 Imports System.Environment
 Imports System.Media.SoundPlayer
 Imports System.Drawing.Drawing2D
-Imports Microsoft.StdFormat
 Imports System.Drawing.Imaging
 Imports System.Drawing
 Imports System.Windows.Forms
@@ -34,10 +33,7 @@ Partial Friend Class Form1
     Private Sub GoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButton.Click
 
         Dim webClient As New System.Net.WebClient
-        Dim Ov, Cn, SC, lb As Object
-        Cn = 0
-        Dim Inn As String = ""
-        lb = Inn
+        Dim line, link, folder As Object
         Cursor.Current = Cursors.WaitCursor
         ' Any failing statement from here on is skipped, so a failed navigation or download does
         ' not stop the handler.
@@ -78,51 +74,51 @@ Partial Friend Class Form1
         lastLink.Text = ""
 
         Do
-            Ov = tex.ReadLine
-            If Ov <> Nothing Then ListBox1.Items.Add(Ov)
+            line = tex.ReadLine
+            If line <> Nothing Then ListBox1.Items.Add(line)
 
-            SC = HTMLsearch(Ov)
+            link = HTMLsearch(line)
 
             ' A link that starts with / is joined to the site's root.
-            If Strings.Left(SC, 1) = "/" And (Strings.Right(address.Text, 1) = "/") Then
-                SC = New Uri(New Uri(address.Text), CStr(SC)).AbsoluteUri
+            If Strings.Left(link, 1) = "/" And (Strings.Right(address.Text, 1) = "/") Then
+                link = New Uri(New Uri(address.Text), CStr(link)).AbsoluteUri
             End If
-            If Strings.Left(SC, 1) = "/" And (Strings.Right(address.Text, 1) <> "/") Then
-                SC = New Uri(New Uri(address.Text), CStr(SC)).AbsoluteUri
+            If Strings.Left(link, 1) = "/" And (Strings.Right(address.Text, 1) <> "/") Then
+                link = New Uri(New Uri(address.Text), CStr(link)).AbsoluteUri
             End If
 
             ' lastLink.Text holds the last absolute link that was added, so a repeat of it is
             ' ignored.
-            If SC <> lastLink.Text Then
-                If (SC <> Nothing And Strings.Left(SC, 4) <> "http") = True Then
-                    lb = address.Text
-                    If (Strings.Right(lb, 1) <> "/") Then
+            If link <> lastLink.Text Then
+                If (link <> Nothing And Strings.Left(link, 4) <> "http") = True Then
+                    folder = address.Text
+                    If (Strings.Right(folder, 1) <> "/") Then
                         Do
-                            lb = Strings.Left(lb, Len(lb) - 1)
-                        Loop While (Strings.Right(lb, 1) <> "/")
+                            folder = Strings.Left(folder, Len(folder) - 1)
+                        Loop While (Strings.Right(folder, 1) <> "/")
                     End If
-                    If (lb <> "http://") Then
+                    If (folder <> "http://") Then
                         ' Only the last entry is compared, so only back-to-back duplicates are
                         ' dropped.
-                        If (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (lb + SC)) And ((Strings.Right((lb + SC), 4) = ".swf")) = True Then
-                            ListBox2.Items.Add(lb + SC)
+                        If (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (folder + link)) And ((Strings.Right((folder + link), 4) = ".swf")) = True Then
+                            ListBox2.Items.Add(folder + link)
                         End If
                     End If
-                    If (lb = "http://") Then
-                        If (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (address.Text + "/" + SC)) And ((Strings.Right((address.Text + "/" + SC), 4) = ".swf")) = True Then
-                            ListBox2.Items.Add(address.Text + "/" + SC)
+                    If (folder = "http://") Then
+                        If (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> (address.Text + "/" + link)) And ((Strings.Right((address.Text + "/" + link), 4) = ".swf")) = True Then
+                            ListBox2.Items.Add(address.Text + "/" + link)
                         End If
                     End If
 
 
                 End If
-                If (SC <> Nothing And Strings.Left(SC, 4) = "http" And (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> SC) And Strings.Right(SC, 4) = ".swf") = True Then
-                    ListBox2.Items.Add(SC)
-                    lastLink.Text = SC
+                If (link <> Nothing And Strings.Left(link, 4) = "http" And (ListBox2.Items.Count = 0 OrElse ListBox2.Items.Item(ListBox2.Items.Count - 1) <> link) And Strings.Right(link, 4) = ".swf") = True Then
+                    ListBox2.Items.Add(link)
+                    lastLink.Text = link
                 End If
             End If
 
-        Loop Until Ov Is Nothing
+        Loop Until line Is Nothing
         tex.Close()
 
     End Sub
@@ -137,8 +133,7 @@ Partial Friend Class Form1
     End Function
 
     Private Sub address_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles address.KeyPress
-        ' Chr(13) is Enter.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = vbCr Then
             ' Cleared so the load takes the typed address, not the last page's.
             pageAddress = ""
             GoButton_Click(Nothing, Nothing)

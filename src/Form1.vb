@@ -4,7 +4,6 @@ Imports System.IO
 Imports System.Threading
 Imports System.Drawing.Imaging
 Imports System.ComponentModel
-Imports Microsoft.StdFormat
 Imports System.Security.Cryptography
 Imports System.Security
 Imports AxShockwaveFlashObjects
@@ -72,10 +71,9 @@ Partial Class Form1
     ''' Resume Next.
     ''' </summary>
     Public Sub FullScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FullScreen.Click
-        Dim r As Object
         On Error Resume Next
         ' Closes the browser panel first if it is open, so the movie is what ends up on screen.
-        Label21_Click(r, r)
+        Label21_Click(Nothing, Nothing)
         ' A borderless form means full screen is active, so this branch restores the normal
         ' window.
         If Me.FormBorderStyle = FormBorderStyle.None Then
@@ -161,7 +159,6 @@ Partial Class Form1
     Private Sub Framespersecond_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Framespersecond.Tick
 
         On Error Resume Next
-        On Error Resume Next
         ' lastFrame holds the frame seen on the previous tick, so this is the frames advanced per tick.
         Label28.Text = CStr(swf.CurrentFrame() - lastFrame)
         lastFrame = CStr(swf.CurrentFrame)
@@ -241,9 +238,6 @@ Partial Class Form1
         ' This registry value is a hand-off written by ListBox2_DoubleClick. The tick loads it as
         ' the movie and then deletes the section, so each stored entry loads only once.
         If GetSetting("AFP", "AFP", "AFP") = Nothing Then Exit Sub
-        swf.BackgroundColor = -1
-        swf.BGColor = 0
-        swf.Base = 0
         swf.BackgroundColor = -1
         swf.BGColor = 0
         swf.Base = 0
@@ -469,9 +463,6 @@ L0:
         swf.BackgroundColor = -1
         swf.BGColor = 0
         swf.Base = 0
-        swf.BackgroundColor = -1
-        swf.BGColor = 0
-        swf.Base = 0
         swf.Movie = a
         ' Executables are allowed by the filter and are launched as processes. Option Compare Text
         ' also matches ".EXE".
@@ -544,9 +535,6 @@ runexe:
     Private Sub ListBox2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox2.DoubleClick
         On Error Resume Next
         swf.Play()
-        swf.BackgroundColor = -1
-        swf.BGColor = 0
-        swf.Base = 0
         swf.BackgroundColor = -1
         swf.BGColor = 0
         swf.Base = 0
