@@ -66,13 +66,13 @@ Partial Public Class Core
     End Sub
     Dim flashinstalled As String
     Dim flashversion As String
-    Public a As Integer
+    Public tick As Integer
     ''' <summary>
-    ''' a counts ticks: tick 0 probes Flash, ticks 1 to 5 check interop files, tick 7 shows the
+    ''' tick counts ticks: tick 0 probes Flash, ticks 1 to 5 check interop files, tick 7 shows the
     ''' version and tick 8 opens the main window. Ticks after the first come every 10 ms.
     ''' </summary>
     Private Sub Timer2_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles Timer2.Elapsed
-        If a = 0 Then
+        If tick = 0 Then
             On Error Resume Next
             Dim i As Integer
             For i = 2 To 6
@@ -80,8 +80,7 @@ Partial Public Class Core
                 ' Tries versions 2 through 6, so flashversion keeps the highest that could be
                 ' created.
                 FL = CreateObject("ShockwaveFlash.ShockwaveFlash." & CStr(i))
-                Dim test As Boolean = IsReference(FL)
-                If test = False Then
+                If IsReference(FL) = False Then
                 Else
                     flashinstalled = 2
                     flashversion = CStr(i)
@@ -93,16 +92,16 @@ Partial Public Class Core
                 Timer2.Stop()
                 eclosvar.Interval = 1
                 eclosvar.Start()
-                a = 0
+                tick = 0
                 Exit Sub
             End If
         End If
-        a += 1
+        tick += 1
         Timer2.Interval = 10
-        If a = 1 Then
+        If tick = 1 Then
             Dim checker As String = "AxInterop.MSComctlLib.dll"
             ' The path is relative, so it resolves against the current working directory.
-            If System.IO.File.Exists(checker) = "False" Then
+            If System.IO.File.Exists(checker) = False Then
                 Timer1.Stop()
                 Timer2.Stop()
                 eclos.Interval = 1
@@ -110,9 +109,9 @@ Partial Public Class Core
                 Exit Sub
             End If
         End If
-        If a = 3 Then
+        If tick = 3 Then
             Dim checker As String = "AxInterop.ShockwaveFlashObjects.dll"
-            If System.IO.File.Exists(checker) = "False" Then
+            If System.IO.File.Exists(checker) = False Then
                 Timer1.Stop()
                 Timer2.Stop()
                 eclos.Interval = 1
@@ -120,9 +119,9 @@ Partial Public Class Core
                 Exit Sub
             End If
         End If
-        If a = 4 Then
+        If tick = 4 Then
             Dim checker As String = "AxInterop.ShockwaveFlashObjects.dll"
-            If System.IO.File.Exists(checker) = "False" Then
+            If System.IO.File.Exists(checker) = False Then
                 Timer1.Stop()
                 Timer2.Stop()
                 eclos.Interval = 1
@@ -130,9 +129,9 @@ Partial Public Class Core
                 Exit Sub
             End If
         End If
-        If a = 5 Then
+        If tick = 5 Then
             Dim checker As String = "Interop.ShockwaveFlashObjects.dll"
-            If System.IO.File.Exists(checker) = "False" Then
+            If System.IO.File.Exists(checker) = False Then
                 Timer1.Stop()
                 Timer2.Stop()
                 eclos.Interval = 1
@@ -140,10 +139,10 @@ Partial Public Class Core
                 Exit Sub
             End If
         End If
-        If a = 7 Then
+        If tick = 7 Then
             Label1.Text = "Detected flash " & flashversion
         End If
-        If a = 8 Then
+        If tick = 8 Then
             InitStart()
         End If
 

@@ -15,13 +15,13 @@ Public Class dropper
     ' flag is "EEP".
     SaveSetting("Advanced Flash Player", "Scanner", "Scan", "NA")
     'Begin Pre-Scan
-    Dim strType As Integer
+    Dim answer As MsgBoxResult
 
-    ' MsgBox returns 6 for Yes (include images), 7 for No (movies only) and 2 for Cancel.
-    strType = MsgBox("Would you like to include compatible images?" & Chr(13) & "Alternatively, press Cancel now to skip searching." & Chr(13) & Chr(13) & "This only scans whole drives; you cannot start a scan from a directory.", MsgBoxStyle.YesNoCancel, "Include images in search?")
+    ' Yes includes images, No searches for movies only and Cancel skips the search.
+    answer = MsgBox("Would you like to include compatible images?" & vbCr & "Alternatively, press Cancel now to skip searching." & vbCr & vbCr & "This only scans whole drives; you cannot start a scan from a directory.", MsgBoxStyle.YesNoCancel, "Include images in search?")
 
     ' Cancel restores the collapsed height before any scan state is touched.
-    If strType = 2 Then Me.Height = 384 : Exit Sub
+    If answer = vbCancel Then Me.Height = 384 : Exit Sub
 
     'Start the scan
     ListBox1.Items.Clear()
@@ -60,8 +60,8 @@ Public Class dropper
     ' spaces intact.
     sw.WriteLine("cd /d """ & fb.SelectedPath & """")
     sw.WriteLine("cd \")
-    If strType = 6 Then sw.WriteLine("dir /s /b *.swf *.jpg *.jpeg > c:\files.txt")
-    If strType = 7 Then sw.WriteLine("dir /s /b *.swf > c:\files.txt")
+    If answer = vbYes Then sw.WriteLine("dir /s /b *.swf *.jpg *.jpeg > c:\files.txt")
+    If answer = vbNo Then sw.WriteLine("dir /s /b *.swf > c:\files.txt")
     sw.WriteLine("exit")
     sw.Close()
 
@@ -152,11 +152,11 @@ Private Sub Timer3_Elapsed(ByVal sender As System.Object, ByVal e As System.Time
         Timer3.Stop()
         Timer3.Enabled = False
         If File.Exists("c:\files.txt") = False Then
-            Dim strType As String = MsgBox("The Media Library is empty. Would you like to scan for items now?", MsgBoxStyle.YesNo, "Media Library")
-            If strType = vbYes Then  ''call scan code here
+            Dim answer As MsgBoxResult = MsgBox("The Media Library is empty. Would you like to scan for items now?", MsgBoxStyle.YesNo, "Media Library")
+            If answer = vbYes Then  ''call scan code here
                 Call Button1_Click(sender, e)
             End If
-            If strType = vbNo Then Exit Sub
+            If answer = vbNo Then Exit Sub
         End If
     End Sub
 
