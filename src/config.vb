@@ -25,10 +25,10 @@ Public Class config
 
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' get_cfg3 runs only on an explicit dispose, while the controls still exist. Moving it
+        ' save_cfg runs only on an explicit dispose, while the controls still exist. Moving it
         ' below MyBase.Dispose would run it after they are torn down.
         If disposing Then
-            Me.get_cfg3()
+            Me.save_cfg()
             If Not (me.components Is Nothing) Then
                 me.components.Dispose()
             End If
@@ -418,7 +418,7 @@ Public Class config
     ''' <summary>
     ''' Saves what frmStyle.get_style fills, so the dialog shows it the next time.
     ''' </summary>
-    Private Sub get_cfg3()
+    Private Sub save_cfg()
         On Error Resume Next
         Dim i As Integer
         For i = 1 To 5

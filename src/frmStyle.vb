@@ -7,7 +7,7 @@ Module frmStyle
     Friend cfg As config
 
     ''' <summary>
-    ''' Fills the dialog's check boxes and path boxes from what config.get_cfg3 saved.
+    ''' Fills the dialog's check boxes and path boxes from what config.save_cfg saved.
     ''' </summary>
     Public Sub get_style()
         On Error Resume Next
