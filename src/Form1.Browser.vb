@@ -80,10 +80,7 @@ Partial Friend Class Form1
             link = HTMLsearch(line)
 
             ' A link that starts with / is joined to the site's root.
-            If Strings.Left(link, 1) = "/" And (Strings.Right(address.Text, 1) = "/") Then
-                link = New Uri(New Uri(address.Text), CStr(link)).AbsoluteUri
-            End If
-            If Strings.Left(link, 1) = "/" And (Strings.Right(address.Text, 1) <> "/") Then
+            If Strings.Left(link, 1) = "/" Then
                 link = New Uri(New Uri(address.Text), CStr(link)).AbsoluteUri
             End If
 
